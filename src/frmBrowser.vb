@@ -631,6 +631,16 @@ Public Class frmBrowser
         Cropping = True
         SetCropBox()
     End Sub
+    ''' <summary>
+    ''' Places the starting crop square in the middle of the screen grab, half as wide as its shorter
+    ''' side, and repaints.
+    ''' </summary>
+    Private Sub SetCropBox()
+        Dim Side As Integer = Math.Min(pboxScreenGrab.ClientSize.Width, pboxScreenGrab.ClientSize.Height) \ 2
+        CropBox = New Rectangle((pboxScreenGrab.ClientSize.Width - Side) \ 2, (pboxScreenGrab.ClientSize.Height - Side) \ 2, Side, Side)
+        CurMode = New Mode()
+        pboxScreenGrab.Refresh()
+    End Sub
     Private Sub btnCaptureThumbnail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaptureThumbnail.Click
         'Finish Cropping an Thumbnail
         Cropping = False

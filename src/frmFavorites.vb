@@ -1,0 +1,44 @@
+Imports System.IO
+
+''' <summary>
+''' Add From Favorites: the Internet shortcuts (*.url) in the user's Favorites folder, with check
+''' boxes. OK writes a SitesAllowed\title.PB_URL for each checked one.
+''' </summary>
+Public Class frmFavorites
+
+    Private Sub frmFavorites_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ListView1.Items.Clear()
+        Dim Folder As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+        If Folder.Length = 0 OrElse Not Directory.Exists(Folder) Then Exit Sub
+        For Each fi As FileInfo In New DirectoryInfo(Folder).GetFiles("*.url", SearchOption.AllDirectories)
+            Dim URL As String = New cIniFile(fi.FullName).GetString("InternetShortcut", "URL")
+            If Len(URL) > 0 Then ListView1.Items.Add(Path.GetFileNameWithoutExtension(fi.Name)).SubItems.Add(URL)
+        Next
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim BadChars() As String = {">", "<", "/", """", "\", "|", ":", "?", "*"}
+        Dim RootDir As String = MyApp.AppDirectory & "\SitesAllowed"
+        Directory.CreateDirectory(RootDir)
+        For Each Item As ListViewItem In ListView1.CheckedItems
+            Dim SiteName As String = Item.Text
+            For Each BadChar As String In BadChars
+                SiteName = SiteName.Replace(BadChar, "")
+            Next
+            Dim FileName As String = RootDir & "\" & SiteName & ".PB_URL"
+            ' Same layout as the shortcuts frmBrowser writes; an existing site is kept.
+            If Not File.Exists(FileName) Then
+                Using sw As New StreamWriter(FileName)
+                    sw.WriteLine("[DEFAULT]")
+                    sw.WriteLine("BASEURL=" & Item.SubItems(1).Text)
+                    sw.WriteLine("[InternetShortcut]")
+                    sw.WriteLine("URL=" & Item.SubItems(1).Text)
+                    sw.WriteLine("[Settings]")
+                    sw.WriteLine("BlockPopUps=" & False)
+                    sw.WriteLine("MaintainDomain=" & False)
+                End Using
+            End If
+        Next
+        Me.DialogResult = DialogResult.OK
+    End Sub
+End Class

@@ -1,0 +1,9 @@
+# Sourced by start.sh and run-tests.sh: Mono's settings for running the program on this machine.
+# MONO_IOMAP lets the program's backslash paths work for file I/O; MONO_CONFIG is Mono's own
+# configuration with the Windows shell stand-in (WindowsShell.dllmap) added.
+stubs_dir=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
+export MONO_IOMAP=all
+export MONO_CONFIG="${TMPDIR:-/tmp}/selrivel-mono-config"
+{ sed '/<\/configuration>/d' /etc/mono/config; grep -v 'configuration>' "$stubs_dir/WindowsShell.dllmap"; echo '</configuration>'; } > "$MONO_CONFIG"
+gcc -shared -fPIC -o "${TMPDIR:-/tmp}/libselrivel-fontfix.so" "$stubs_dir/fontconfig-fix.c"
+export LD_PRELOAD="${TMPDIR:-/tmp}/libselrivel-fontfix.so"
