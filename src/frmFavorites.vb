@@ -9,7 +9,9 @@ Public Class frmFavorites
     Private Sub frmFavorites_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ListView1.Items.Clear()
         Dim Folder As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
-        If Folder.Length = 0 OrElse Not Directory.Exists(Folder) Then Exit Sub
+        ' Where the system names no Favorites folder, it is the one in the user's profile.
+        If Folder.Length = 0 Then Folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Favorites")
+        If Not Directory.Exists(Folder) Then Exit Sub
         For Each fi As FileInfo In New DirectoryInfo(Folder).GetFiles("*.url", SearchOption.AllDirectories)
             Dim URL As String = New cIniFile(fi.FullName).GetString("InternetShortcut", "URL")
             If Len(URL) > 0 Then ListView1.Items.Add(Path.GetFileNameWithoutExtension(fi.Name)).SubItems.Add(URL)

@@ -33,7 +33,8 @@ Public Module modShortcuts
         Dim IconIndex As Integer = CInt(Mid(IconLocation, InStrRev(IconLocation, ",") + 1))
         If IconFile.Length = 0 Then IconFile = Shortcut.TargetPath
         Dim Icon As Bitmap = ImageFromIco(Environment.ExpandEnvironmentVariables(IconFile), IconIndex)
-        If Icon Is Nothing Then Icon = My.Resources.NoIcon.ToBitmap
+        ' Without an icon the program gets a blank one.
+        If Icon Is Nothing Then Icon = New Bitmap(32, 32)
         Game.Image = ShrinkImage(Icon, 32, 32, True)
 
         If CreatePNG Then
@@ -99,13 +100,14 @@ Public Module modShortcuts
     ''' <summary>The image of an .ico file (or of a bitmap saved under that name); Nothing when unreadable.</summary>
     Public Function ImageFromIco(ByVal FileName As String, ByVal Index As Integer) As Bitmap
         Try
-            Using ico As New Icon(FileName)
-                Return ico.ToBitmap
-            End Using
-        Catch
-        End Try
-        Try
-            Return New Bitmap(New MemoryStream(File.ReadAllBytes(FileName)))
+            Dim Data As Byte() = File.ReadAllBytes(FileName)
+            If Data.Length > 4 AndAlso Data(0) = 0 AndAlso Data(1) = 0 AndAlso Data(2) = 1 AndAlso Data(3) = 0 Then
+                Using ico As New Icon(New MemoryStream(Data))
+                    Return New Bitmap(ico.ToBitmap)
+                End Using
+            End If
+            If Data.Length > 2 AndAlso Data(0) = AscW("B"c) AndAlso Data(1) = AscW("M"c) Then Return New Bitmap(New MemoryStream(Data))
+            Return Nothing
         Catch
             Return Nothing
         End Try

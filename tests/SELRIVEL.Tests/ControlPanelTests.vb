@@ -1,0 +1,192 @@
+Imports SELRIVEL
+
+''' <summary>Jobs 6 to 15: the parents' control panel.</summary>
+Public Class ControlPanelTests
+    Public Sub New()
+        FreshProgram()
+    End Sub
+
+    Private Function AddKid(ByVal FName As String, Optional ByVal Avatar As Integer = 3) As Boolean
+        Dim Dialog As New frmKid
+        Dialog.Init(True, True, MyApp.Kids, 0, "", "", "", "", False, False, False, True, True, True, True)
+        Dialog.Show()
+        Dialog.tboxFName.Text = FName
+        Dialog.ListBox1.SelectedIndex = Avatar
+        Dim Answer As Timer = WhenDialogShows(Sub(f) ClickButton(f, "OK"))
+        Dialog.btnSave.PerformClick()
+        Answer.Dispose()
+        Dim Saved As Boolean = Dialog.DialogResult = DialogResult.OK
+        Dialog.Dispose()
+        Return Saved
+    End Function
+
+    <Fact>
+    Public Sub KidsAreAddedCheckedForDuplicatesAndKept()
+        Assert.True(AddKid("Ann"))
+        Assert.False(AddKid("ANN"))
+        Dim Dialog As New frmKid
+        Dialog.Init(True, True, MyApp.Kids)
+        Dialog.tboxFName.Text = "Ann!"
+        Assert.False(Dialog.btnSave.Enabled)
+        Dialog.Dispose()
+
+        Assert.Equal(1, MyApp.Kids.Count)
+        Assert.Equal("Avatar03", MyApp.Kids(1).ImagePath)
+        SaveSettingsToXML()
+        MyApp.Kids = New Collection
+        LoadSettingsFromXML()
+        Assert.Equal("Ann", MyApp.Kids(1).FName)
+        Assert.NotNull(MyApp.Kids(1).Image)
+    End Sub
+
+    <Fact>
+    Public Sub RenamingAProgramRenamesItsShortcutAndTheKidsBlockedLists()
+        MakeProgram("Paint")
+        Dim Kid As New cKids With {.FName = "Bo", .LName = "", .BlockedApps = """Paint"""}
+        MyApp.Kids.Add(Kid, "Bo")
+        ' A control panel is never disposed here: closing it ends the program.
+        Dim Panel As New frmSettings
+        Panel.Show()
+        If True Then
+            Assert.Equal(1, MyApp.MasterListofApps.Count)
+            Panel.TabControl.SelectedTab = Panel.TabPageGames
+            Panel.ListViewApps.Items(0).Selected = True
+            Dim Answer As Timer = WhenDialogShows(Sub(f)
+                                                      Controls(Of TextBox)(f)(0).Text = "Drawing"
+                                                      ClickButton(f, "OK")
+                                                  End Sub)
+            Panel.btnRenameApp.PerformClick()
+            Answer.Dispose()
+            Panel.Hide()
+        End If
+        Assert.True(File.Exists(MyApp.AppDirectory & "/AppsAllowed/Drawing.lnk"))
+        Assert.Equal("""Drawing""", Kid.BlockedApps)
+    End Sub
+
+    <Fact>
+    Public Sub SitesComeFromFavoritesAndTheirOptionsAndRenamesAreKept()
+        Dim Favorites As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Favorites")
+        Directory.CreateDirectory(Favorites)
+        File.WriteAllText(Path.Combine(Favorites, "Zoo.url"), "[InternetShortcut]" & vbCrLf & "URL=http://zoo.example/" & vbCrLf)
+        Using Dialog As New frmFavorites
+            Dialog.Show()
+            Assert.Equal(1, Dialog.ListView1.Items.Count)
+            Dialog.ListView1.Items(0).Checked = True
+            Dialog.btnOK.PerformClick()
+        End Using
+        Dim Site As String = MyApp.AppDirectory & "/SitesAllowed/Zoo.PB_URL"
+        Assert.Equal("http://zoo.example/", New cIniFile(Site).GetString("InternetShortcut", "URL"))
+
+        Dim Kid As New cKids With {.FName = "Bo", .LName = "", .BlockedSites = """Zoo"""}
+        MyApp.Kids.Add(Kid, "Bo")
+        LoadMasterListofSites()
+        Using Options As New frmWebSite
+            Options.Init(1)
+            Options.Show()
+            Options.tboxSiteName.Text = "Zoo Animals"
+            Options.chkBlockPopUps.Checked = True
+            Options.btnSave.PerformClick()
+        End Using
+        Dim Renamed As String = MyApp.AppDirectory & "/SitesAllowed/Zoo Animals.PB_URL"
+        Assert.False(File.Exists(Site))
+        Assert.True(New cIniFile(Renamed).GetBoolean("Settings", "BlockPopUps", False))
+        Assert.False(New cIniFile(Renamed).GetBoolean("Settings", "MaintainDomain", True))
+        Assert.Equal("""Zoo Animals""", Kid.BlockedSites)
+    End Sub
+
+    <Fact>
+    Public Sub PrimaryUserPresetsSetStartUpAndShutDown()
+        MyApp.PrimaryUser = 1
+        Dim Panel As New frmSettings
+        If True Then
+            Panel.LoadControlPanelValuesFrom_MyApp()
+            Assert.True(Panel.radioManual.Checked)
+            Assert.True(Panel.radioNoExit.Checked)
+            Assert.False(Panel.grpShutDown.Enabled)
+            Panel.radioPrimarilyKid.Checked = True
+            Assert.True(Panel.radioBoot.Checked)
+            Assert.True(Panel.checkDisableRun.Checked)
+            Assert.True(Panel.RadioHibernate.Checked)
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub AnInvalidVideoAddressIsReported()
+        Dim Panel As New frmSettings
+        If True Then
+            Panel.Show()
+            Panel.TabControl.SelectedTab = Panel.TabPageVideo
+            Panel.txtFLVurl.Text = "http://example.com/not-a-video"
+            Dim Shown As String = ""
+            Dim Answer As Timer = WhenDialogShows(Sub(f)
+                                                      Shown = f.GetType().Name
+                                                      ClickButton(f, "OK")
+                                                  End Sub)
+            Panel.btnDownloadFLV.PerformClick()
+            Answer.Dispose()
+            Assert.NotEqual("", Shown)
+            Assert.Equal("", Panel.txtFLVurl.Text)
+            Panel.Hide()
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsVersionAndSerial()
+        MyApp.SN = "ABCDE - FGHIJ"
+        Dim Panel As New frmSettings
+        If True Then
+            Panel.Show()
+            Assert.StartsWith("Version: ", Panel.lblVersion.Text)
+            Assert.Equal("S/N: ABCDE-FGHIJ", Panel.lblSerialNumber.Text)
+            Panel.Hide()
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub SetupWizardKeepsTheChoices()
+        Using Wizard As New frmWizard
+            Wizard.Show()
+            Wizard.radioParent.Checked = True
+            Wizard.radioInteractive.Checked = True
+            Dim Answer As Timer = WhenDialogShows(Sub(f) ClickButton(f, "OK"))
+            Wizard.btnFinish.PerformClick()
+            Answer.Dispose()
+            Assert.Equal(DialogResult.OK, Wizard.DialogResult)
+        End Using
+        Assert.Equal(1, MyApp.PrimaryUser)
+        Assert.True(MyApp.UseFlash)
+    End Sub
+
+    <Fact>
+    Public Sub QuittingSavesSettingsAndRegistry()
+        StartApp()
+        MyApp.StartUpMode = 0
+        MyApp.Kids.Add(New cKids With {.FName = "Cy", .LName = ""}, "Cy")
+        SaveRegistryChanges()
+        PrepareToExit()
+        Assert.True(File.Exists(MyApp.AppDirectory & "/Settings.xml"))
+        Dim Run As Object = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "SELRIVEL", Nothing)
+        Assert.Equal(Chr(34) & Application.ExecutablePath & Chr(34), Run)
+        UndoRegistryChangesAtTrialExpiration()
+        Assert.Null(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "SELRIVEL", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub EnteringTheBackyardNeedsAKid()
+        Dim Panel As New frmSettings
+        If True Then
+            Panel.Show()
+            Dim Shown As String = ""
+            Dim Answer As Timer = WhenDialogShows(Sub(f)
+                                                      Shown = f.Text
+                                                      ClickButton(f, "OK")
+                                                  End Sub)
+            Panel.btnReturn2KidDesktop.PerformClick()
+            Answer.Dispose()
+            Assert.Equal("No Kids Defined", Shown)
+            Assert.True(Panel.Visible)
+            Assert.Equal(3, Panel.TabControl.SelectedIndex)
+            Panel.Hide()
+        End If
+    End Sub
+End Class
