@@ -72,7 +72,7 @@ Partial Class frmDialog
         Me.Name = "frmDialog"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Jellybean PC"
+        Me.Text = ""
         Me.TopMost = True
         Me.ResumeLayout(False)
 

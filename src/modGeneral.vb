@@ -94,6 +94,8 @@ Public Module modGeneral
         Cursor.Show()
         frmGlobalWelcome.ShowKids()
         frmGlobalWelcome.Show()
+        ' The kid screens fill the screen: shown again after a Hide, they are maximised anew.
+        frmGlobalWelcome.WindowState = FormWindowState.Maximized
         frmGlobalWelcome.Activate()
         frmGlobalBackyard.Timer1.Enabled = True
     End Sub
@@ -107,6 +109,7 @@ Public Module modGeneral
         If MyApp.LogEvents Then My.Application.Log.WriteEntry("Enter Backyard: " & Kid.FName)
         If MyApp.UseFlash Then
             frmGlobalFLASHBackyard.Show()
+            frmGlobalFLASHBackyard.WindowState = FormWindowState.Maximized
             frmGlobalWelcome.Hide()
             frmGlobalFLASHBackyard.PushKidToMovie()
         Else
@@ -114,6 +117,7 @@ Public Module modGeneral
                 .PositionBackyardIcons()
                 .PaintBackgroundImage(False, False)
                 .Show()
+                .WindowState = FormWindowState.Maximized
                 frmGlobalWelcome.Hide()
                 .FlyPlane()
                 If MyApp.IsTouchScreen Then Cursor.Hide()
@@ -143,7 +147,7 @@ Public Module modGeneral
             MyApp.RunningGame = Process.Start(Info)
         Catch ex As Exception
             frmGlobalBackyard.picLaunching.Visible = False
-            MsgBox(Title & " could not be started." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Jellybean PC")
+            MsgBox(Title & " could not be started." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
         If MyApp.RunningGame Is Nothing Then Exit Sub

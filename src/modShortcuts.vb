@@ -46,7 +46,8 @@ Public Module modShortcuts
     End Function
 
     ''' <summary>
-    ''' A site from its shortcut file; the image comes from Title.ico beside it, or stays Nothing.
+    ''' A site from its shortcut file; the image comes from Title.ico beside it, else it is the
+    ''' browser icon.
     ''' With CreatePNGs, the 32, 48 and 256 pixel PNGs are written into SitesAllowed.
     ''' </summary>
     Public Function ExtractInfoFromSiteShortcut(ByVal fi As FileInfo, ByVal Extension As String, ByVal CreatePNGs As Boolean) As cWebsites
@@ -56,11 +57,12 @@ Public Module modShortcuts
         Dim IconFile As String = Path.Combine(fi.DirectoryName, Site.Title & ".ico")
         Dim Icon As Bitmap = Nothing
         If File.Exists(IconFile) Then Icon = ImageFromIco(IconFile, 0)
-        If Icon IsNot Nothing Then Site.Image = ShrinkImage(Icon, 32, 32, True)
+        If Icon Is Nothing Then Icon = My.Resources.PBBrowser32x32
+        Site.Image = ShrinkImage(Icon, 32, 32, True)
 
         If CreatePNGs Then
             Dim PNGs As New clsPNGsFromIcon
-            PNGs.Init("SitesAllowed", Site.Title, IconFile, 0, If(Site.Image, My.Resources.PBBrowser32x32))
+            PNGs.Init("SitesAllowed", Site.Title, IconFile, 0, Site.Image)
             PNGs.CreateAllPNGfiles()
         End If
         Return Site

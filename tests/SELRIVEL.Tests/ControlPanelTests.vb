@@ -80,6 +80,11 @@ Public Class ControlPanelTests
         Dim Kid As New cKids With {.FName = "Bo", .LName = "", .BlockedSites = """Zoo"""}
         MyApp.Kids.Add(Kid, "Bo")
         LoadMasterListofSites()
+        ' The kid's options list the site, without an icon of its own, unticked.
+        Using KidOptions As New frmKid
+            KidOptions.Init(False, True, MyApp.Kids, 1, "Bo", "", "", "", False, False, False, True, True, True, True)
+            Assert.False(KidOptions.LViewSites.Items(0).Checked)
+        End Using
         Using Options As New frmWebSite
             Options.Init(1)
             Options.Show()

@@ -54,7 +54,8 @@ Public Class KidDesktopTests
         Assert.False(GameOpen)
         Assert.True(File.Exists(Game.FilePath & ".ran"))
 
-        LaunchGameOrSite(Site.FileNameWithPath, "", "/P", Site.Title)
+        ' The kid may print, so the site gets /P.
+        Invoke(frmGlobalBackyard, "frmBackyard_MouseClick", frmGlobalBackyard, New MouseEventArgs(MouseButtons.Left, 1, Site.Rect.X + 5, Site.Rect.Y + 5, 0))
         WaitFor(Function() Not GameOpen)
         Assert.Equal("/P", File.ReadAllText(MyApp.AppDirectory & "/SitesAllowed/Zoo.ran").Trim)
 

@@ -50,8 +50,11 @@ Public Class SharedCodeTests
         Assert.Equal(Target, Game.FilePath)
         Assert.Equal(Path.GetDirectoryName(Target), Game.WorkingDir)
         Assert.Equal(New Size(32, 32), Game.Image.Size)
+        Dim PNG As String = MyApp.AppDirectory & "/AppsAllowed/Puzzle48.png"
+        Assert.True(File.Exists(PNG))
         ' A new icon drops the old PNGs so they are made again.
         ChangeShortcutIcon("Puzzle.sh", Target, "Puzzle.lnk", MyApp.AppDirectory & "/AppsAllowed/", "/tmp/icon.ico", 2)
+        Assert.False(File.Exists(PNG))
         Assert.Equal("/tmp/icon.ico,2", CType(New IWshRuntimeLibrary.IWshShell_Class().CreateShortcut(Shortcut.FullName), IWshRuntimeLibrary.IWshShortcut_Class).IconLocation)
     End Sub
 
@@ -62,7 +65,7 @@ Public Class SharedCodeTests
         File.WriteAllText(Site, "[DEFAULT]" & vbCrLf & "BASEURL=http://farm.example/" & vbCrLf & "[Settings]" & vbCrLf & "BlockPopUps=True" & vbCrLf)
         Dim Found As cWebsites = ExtractInfoFromSiteShortcut(New FileInfo(Site), ".PB_URL", False)
         Assert.Equal("Farm", Found.Title)
-        Assert.Null(Found.Image)
+        Assert.Equal(New Size(32, 32), Found.Image.Size)
         Dim Ini As New cIniFile(Site)
         Assert.True(Ini.GetBoolean("Settings", "BlockPopUps", False))
         Ini.WriteBoolean("Settings", "BlockPopUps", False)
