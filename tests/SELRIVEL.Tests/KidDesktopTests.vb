@@ -104,6 +104,19 @@ Public Class KidDesktopTests
     End Sub
 
     <Fact>
+    Public Sub KeyboardLockSwallowsSystemKeysAndPassesTheRest()
+        Const HC_ACTION As Integer = 0, LLKHF_ALTDOWN As Integer = &H20
+        Dim AltTab As New Keyboard.KBDLLHOOKSTRUCT With {.vkCode = Keyboard.VK_TAB, .flags = LLKHF_ALTDOWN}
+        Dim WindowsKey As New Keyboard.KBDLLHOOKSTRUCT With {.vkCode = Keyboard.VK_LWIN}
+        Dim Letter As New Keyboard.KBDLLHOOKSTRUCT With {.vkCode = Asc("A")}
+        Assert.Equal(1, Keyboard.KeyboardCallback(HC_ACTION, 0, AltTab))
+        Assert.Equal(1, Keyboard.KeyboardCallback(HC_ACTION, 0, WindowsKey))
+        ' A letter, and any event that is not HC_ACTION, goes on to the next hook.
+        Assert.Equal(0, Keyboard.KeyboardCallback(HC_ACTION, 0, Letter))
+        Assert.Equal(0, Keyboard.KeyboardCallback(-1, 0, AltTab))
+    End Sub
+
+    <Fact>
     Public Sub PowerButtonFollowsTheShutDownMode()
         StartWithKid(New cKids With {.FName = "Hal", .LName = ""})
         ' Hibernate (a no-op through the Windows stand-in) keeps the welcome screen.
