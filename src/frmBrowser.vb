@@ -213,40 +213,15 @@ Public Class frmBrowser
 
     Private Sub CreatePB_URL()
         'From the URL entered in the textbox, we will create a .PB_URL file and a .ico file in the SitesAllowed Folder
-        Dim rootURL, icoFile, sFileName As String
-        Dim BadChars() As String
+        Dim rootURL, icoFile As String
         Dim RootDir, icoURL As String
         Dim sSiteName As String = tboxSiteName.Text
         Dim siteURL As String
-        Dim i As Integer
-        Dim sw As System.IO.StreamWriter
-
-        'Remove the characters that are not allowed in a file name
-        BadChars = New String() {">", "<", "/", """", "\", "|", ":", "?", "*"}
-        ' Strips characters Windows forbids in file names, so "News: Today?" becomes "News Today".
-        For i = 0 To BadChars.GetUpperBound(0)
-            sSiteName = sSiteName.Replace(BadChars(i), "")
-        Next
 
         siteURL = WebBrowser1.Document.Url.ToString
         RootDir = MyApp.AppDirectory & "\SitesAllowed"
-        ' An existing shortcut file is kept as is. Adding the same title again keeps the first URL
-        ' and settings, while the icon below is always replaced.
-        sFileName = RootDir & "\" & sSiteName & ".PB_URL"
-
-        'Create the PB_URL file
-        If Not File.Exists(sFileName) Then
-            sw = New System.IO.StreamWriter(sFileName)
-            sw.WriteLine("[DEFAULT]")
-            sw.WriteLine("BASEURL=" & siteURL)
-            sw.WriteLine("[InternetShortcut]")
-            sw.WriteLine("URL=" & siteURL)
-            sw.WriteLine("[Settings]")
-            ' Booleans concatenate as True or False.
-            sw.WriteLine("BlockPopUps=" & chkBlockPopUps.Checked)
-            sw.WriteLine("MaintainDomain=" & chkBlockDomainChange.Checked)
-            sw.Close()
-        End If
+        'Create the PB_URL file; the name loses the characters that are not allowed in a file name
+        sSiteName = CreatePB_URLFile(sSiteName, siteURL, chkBlockPopUps.Checked, chkBlockDomainChange.Checked)
 
         'Create the site icon
         rootURL = modShortcuts.GetRootURL(siteURL)

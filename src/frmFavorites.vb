@@ -19,27 +19,9 @@ Public Class frmFavorites
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim BadChars() As String = {">", "<", "/", """", "\", "|", ":", "?", "*"}
-        Dim RootDir As String = MyApp.AppDirectory & "\SitesAllowed"
-        Directory.CreateDirectory(RootDir)
+        Directory.CreateDirectory(MyApp.AppDirectory & "\SitesAllowed")
         For Each Item As ListViewItem In ListView1.CheckedItems
-            Dim SiteName As String = Item.Text
-            For Each BadChar As String In BadChars
-                SiteName = SiteName.Replace(BadChar, "")
-            Next
-            Dim FileName As String = RootDir & "\" & SiteName & ".PB_URL"
-            ' Same layout as the shortcuts frmBrowser writes; an existing site is kept.
-            If Not File.Exists(FileName) Then
-                Using sw As New StreamWriter(FileName)
-                    sw.WriteLine("[DEFAULT]")
-                    sw.WriteLine("BASEURL=" & Item.SubItems(1).Text)
-                    sw.WriteLine("[InternetShortcut]")
-                    sw.WriteLine("URL=" & Item.SubItems(1).Text)
-                    sw.WriteLine("[Settings]")
-                    sw.WriteLine("BlockPopUps=" & False)
-                    sw.WriteLine("MaintainDomain=" & False)
-                End Using
-            End If
+            CreatePB_URLFile(Item.Text, Item.SubItems(1).Text, False, False)
         Next
         Me.DialogResult = DialogResult.OK
     End Sub

@@ -80,6 +80,31 @@ Public Module modShortcuts
     End Sub
 
     ''' <summary>
+    ''' Writes SitesAllowed\SiteName.PB_URL for URL and returns the name used, without the characters
+    ''' Windows forbids in file names ("News: Today?" becomes "News Today"). An existing shortcut
+    ''' file is kept as is, with its first URL and settings.
+    ''' </summary>
+    Public Function CreatePB_URLFile(ByVal SiteName As String, ByVal URL As String, ByVal BlockPopUps As Boolean, ByVal MaintainDomain As Boolean) As String
+        For Each BadChar As String In New String() {">", "<", "/", """", "\", "|", ":", "?", "*"}
+            SiteName = SiteName.Replace(BadChar, "")
+        Next
+        Dim FileName As String = MyApp.AppDirectory & "\SitesAllowed\" & SiteName & ".PB_URL"
+        If Not File.Exists(FileName) Then
+            Using sw As New StreamWriter(FileName)
+                sw.WriteLine("[DEFAULT]")
+                sw.WriteLine("BASEURL=" & URL)
+                sw.WriteLine("[InternetShortcut]")
+                sw.WriteLine("URL=" & URL)
+                sw.WriteLine("[Settings]")
+                ' Booleans concatenate as True or False.
+                sw.WriteLine("BlockPopUps=" & BlockPopUps)
+                sw.WriteLine("MaintainDomain=" & MaintainDomain)
+            End Using
+        End If
+        Return SiteName
+    End Function
+
+    ''' <summary>
     ''' Points the shortcut Folder\ShortcutFileName at a new icon and deletes its PNGs, so that they
     ''' are made again from the new icon.
     ''' </summary>
