@@ -9,7 +9,6 @@ Public Class frmFLASHBackyard
     Private Sub frmFLASHBackyard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The player loads movies from files, so the PARADE resource is written out first.
         Dim MovieFile As String = MyApp.AppDirectory & "\Interactive\PARADE.swf"
-        IO.Directory.CreateDirectory(MyApp.AppDirectory & "\Interactive")
         IO.File.WriteAllBytes(MovieFile, My.Resources.PARADE)
         FlashPlayer.Movie = MovieFile
     End Sub

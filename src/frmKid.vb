@@ -65,8 +65,9 @@ Public Class frmKid
             _HidePrinters = False
             _LockDriveDoors = False
             _ShowIntro = True
-            _Password = ""
+            _Password = Password
             tboxFName.Text = _FName
+            tboxPassword.Text = _Password
             tboxLName.Text = _LName
 
             'set printing restrictions
@@ -81,9 +82,9 @@ Public Class frmKid
             End If
 
             chkLockDriveDoors.Checked = _LockDriveDoors
-            chkPhotos.Checked = _ShowPhotos
-            chkMusic.Checked = _ShowMusic
-            chkVideos.Checked = _ShowVideos
+            chkPhotos.Checked = ShowPhotos
+            chkMusic.Checked = ShowMusic
+            chkVideos.Checked = ShowVideos
             chkShowIntro.Checked = _ShowIntro
 
             pBoxKid.Image = My.Resources.Silhouette
@@ -301,7 +302,7 @@ Public Class frmKid
         Else
             'check for a duplication
             For Each ExistingKid As cKids In MyApp.Kids
-                If _Adding And UCase(ExistingKid.FName) = UCase(_FName) And UCase(ExistingKid.LName) = UCase(_LName) Then
+                If UCase(ExistingKid.FName) = UCase(_FName) And UCase(ExistingKid.LName) = UCase(_LName) Then
                     MsgBox("You have entered a duplicate kid name.  Please change either the first or last name to make unique.", MsgBoxStyle.Exclamation, "Name Already Exits")
                     ' DialogResult None keeps the dialog open. Save stays disabled until the next
                     ' edit calls SetBtnStatus.

@@ -409,7 +409,7 @@ Partial Public Class frmSettings 'ControlPanel
         ' The kid desktop cannot be entered without at least one kid. The settings stay open, on
         ' the tab to add one.
         If MyApp.Kids.Count = 0 Then
-            TabControl.SelectTab(3)
+            TabControl.SelectTab(0)
             MsgBox("You must first add a child.  Click on the [Add] button.", MsgBoxStyle.Exclamation, "No Kids Defined")
             Exit Sub
         End If

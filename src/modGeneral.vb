@@ -19,6 +19,9 @@ Public Module modGeneral
     ''' <summary>True while a program or site started from the backyard is running.</summary>
     Public GameOpen As Boolean
 
+    ''' <summary>True once PrepareToExit has run.</summary>
+    Private Exiting As Boolean
+
     Public threadCheckConnection As New Thread(AddressOf CheckConnection)
 
     ''' <summary>
@@ -28,6 +31,7 @@ Public Module modGeneral
     Public Sub StartApp()
         GoHourGlass(True)
         MyApp.AppDirectory = Application.StartupPath
+        Directory.CreateDirectory(MyApp.AppDirectory & "\Interactive")
         MyApp.OS = My.Computer.Info.OSVersion
         If File.Exists(MyApp.AppDirectory & "\SN.txt") Then MyApp.SN = File.ReadAllText(MyApp.AppDirectory & "\SN.txt")
         MyApp.ScreenW = Screen.PrimaryScreen.Bounds.Width
@@ -47,6 +51,8 @@ Public Module modGeneral
         frmGlobalBackyard = New frmBackyard
         frmGlobalFLASHBackyard = New frmFLASHBackyard
         HookKeyboard()
+        ' An activated start goes on before the activation wizard has closed the splash.
+        If Application.OpenForms("frmSplash") IsNot Nothing Then frmSplash.Close()
 
         ' Both first screens load the master lists of programs and sites.
         If MyApp.Kids.Count = 0 Then
@@ -171,13 +177,19 @@ Public Module modGeneral
 
     ''' <summary>Saves the settings, unhooks the keyboard and gives Windows its interface back.</summary>
     Public Sub PrepareToExit()
+        Exiting = True
         SaveSettingsToXML()
         UnhookKeyboard()
         HideWindowsInterface(False)
         RecoverHiddenWindows()
     End Sub
 
+    ''' <summary>
+    ''' The control panel's Closing. After Quit has prepared, Application.Exit is closing every form
+    ''' and the program ends when it returns; ending here would deadlock under Mono.
+    ''' </summary>
     Public Sub ExitAppFromSettings()
+        If Exiting Then Exit Sub
         PrepareToExit()
         End
     End Sub

@@ -40,6 +40,31 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub KidOptionsRefuseAnotherKidsNameAndAddKidThenStartsBlank()
+        Assert.True(AddKid("Ann"))
+        Assert.True(AddKid("Ben"))
+        ' One dialog serves Kid Options and Add Kid..., as the control panel's does.
+        Dim Dialog As New frmKid
+        Dialog.Init(False, True, MyApp.Kids, 2, "Ben", "", "Avatar03", "Pw", False, False, False, False, False, False, True)
+        Dialog.Show()
+        Dialog.tboxFName.Text = "ANN"
+        Dim Shown As String = ""
+        Dim Answer As Timer = WhenDialogShows(Sub(f)
+                                                  Shown = f.Text
+                                                  ClickButton(f, "OK")
+                                              End Sub)
+        Dialog.btnSave.PerformClick()
+        Answer.Dispose()
+        Assert.Equal("Name Already Exits", Shown)
+        Assert.Equal("Ben", MyApp.Kids(2).FName)
+
+        Dialog.Init(True, True, MyApp.Kids, 0, "", "", "", "", False, False, False, True, True, True, True)
+        Assert.Equal("", Dialog.tboxPassword.Text)
+        Assert.True(Dialog.chkPhotos.Checked And Dialog.chkMusic.Checked And Dialog.chkVideos.Checked)
+        Dialog.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub RenamingAProgramRenamesItsShortcutAndTheKidsBlockedLists()
         MakeProgram("Paint")
         Dim Kid As New cKids With {.FName = "Bo", .LName = "", .BlockedApps = """Paint"""}
@@ -116,6 +141,16 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub PhotoChoicesAreSavedOnAFirstRun()
+        StartApp()
+        frmGlobalSettings.TabControl.SelectedTab = frmGlobalSettings.TabPagePhotos
+        Assert.NotEqual(0, frmGlobalSettings.treePhotoFolders.Nodes.Count)
+        Invoke(frmGlobalSettings, "SaveControlPanelValuesTo_MyApp")
+        Assert.True(File.Exists(MyApp.AppDirectory & "/Interactive/Photos.xml"))
+        frmGlobalSettings.Hide()
+    End Sub
+
+    <Fact>
     Public Sub AnInvalidVideoAddressIsReported()
         Dim Panel As New frmSettings
         If True Then
@@ -181,6 +216,7 @@ Public Class ControlPanelTests
         Dim Panel As New frmSettings
         If True Then
             Panel.Show()
+            Panel.TabControl.SelectedTab = Panel.TabPageOptions
             Dim Shown As String = ""
             Dim Answer As Timer = WhenDialogShows(Sub(f)
                                                       Shown = f.Text
@@ -190,7 +226,7 @@ Public Class ControlPanelTests
             Answer.Dispose()
             Assert.Equal("No Kids Defined", Shown)
             Assert.True(Panel.Visible)
-            Assert.Equal(3, Panel.TabControl.SelectedIndex)
+            Assert.Same(Panel.TabPageKids, Panel.TabControl.SelectedTab)
             Panel.Hide()
         End If
     End Sub
