@@ -47,6 +47,8 @@ Public Class frmFLASHBackyard
         Request.LoadXml(e.request)
         Select Case Request.DocumentElement.GetAttribute("name")
             Case "Launch"
+                ' As in the classic backyard, nothing else starts while a program runs.
+                If GameOpen Then Exit Sub
                 Dim Title As String = Request.SelectSingleNode("/invoke/arguments/string").InnerText
                 If MyApp.CurrentGames.Contains(Title) Then
                     Dim Game As cGames = MyApp.CurrentGames(Title)

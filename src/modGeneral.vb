@@ -25,8 +25,8 @@ Public Module modGeneral
     Public threadCheckConnection As New Thread(AddressOf CheckConnection)
 
     ''' <summary>
-    ''' Runs after the trial or activation: fills MyApp, creates the global forms, hooks the keyboard
-    ''' and shows the first screen (the control panel until a kid is added).
+    ''' Runs after the trial or activation: fills MyApp, creates the global forms and shows the first
+    ''' screen (the control panel until a kid is added).
     ''' </summary>
     Public Sub StartApp()
         GoHourGlass(True)
@@ -50,7 +50,6 @@ Public Module modGeneral
         frmGlobalSettings = New frmSettings
         frmGlobalBackyard = New frmBackyard
         frmGlobalFLASHBackyard = New frmFLASHBackyard
-        HookKeyboard()
         ' An activated start goes on before the activation wizard has closed the splash.
         If Application.OpenForms("frmSplash") IsNot Nothing Then frmSplash.Close()
 
@@ -66,6 +65,9 @@ Public Module modGeneral
     ''' <summary>Leaves kid mode for the control panel (after the password dialog).</summary>
     Public Sub SwitchToSettings()
         frmGlobalBackyard.Timer1.Enabled = False
+        ' The parent's keys work in the control panel, and a Ctrl+Alt+P from the kids' side is dropped.
+        UnhookKeyboard()
+        Keyboard.CtrlAltPDetected = False
         frmGlobalBackyard.Hide()
         frmGlobalFLASHBackyard.Hide()
         frmGlobalWelcome.Hide()
@@ -81,10 +83,14 @@ Public Module modGeneral
         End With
     End Sub
 
-    ''' <summary>Enter the Backyard: the control panel gives way to the welcome screen.</summary>
+    ''' <summary>
+    ''' Enter the Backyard: the control panel gives way to the welcome screen, and the keyboard is
+    ''' locked while the kids' side is shown.
+    ''' </summary>
     Public Sub SettingsToWelcome(ByVal HideWindows As Boolean)
         frmGlobalSettings.Hide()
         If HideWindows Then HideWindowsInterface(True)
+        HookKeyboard()
         LoadMasterListofApps()
         LoadMasterListofSites()
         SwitchToWelcomeScreen()
@@ -203,14 +209,25 @@ Public Module modGeneral
     Public Sub PowerButton()
         Select Case MyApp.ShutDownMode
             Case 0 'hibernate; the kid comes back to the welcome screen
+                EnableShutdownPrivilege()
                 SetSuspendState(True, False, False)
             Case 1 'exit to Windows
                 ExitAppFromBackyard()
             Case 3 'shut down
                 PrepareToExit()
+                EnableShutdownPrivilege()
                 ExitWindowsEx(EWX_SHUTDOWN, 0)
                 End
         End Select
+    End Sub
+
+    ''' <summary>Windows shuts down or hibernates only for a process with this privilege enabled.</summary>
+    Private Sub EnableShutdownPrivilege()
+        Dim Token As IntPtr
+        Dim Privileges As New TOKEN_PRIVILEGES With {.PrivilegeCount = 1, .Attributes = SE_PRIVILEGE_ENABLED}
+        If OpenProcessToken(Process.GetCurrentProcess.Handle, TOKEN_ADJUST_PRIVILEGES Or TOKEN_QUERY, Token) AndAlso LookupPrivilegeValue(Nothing, "SeShutdownPrivilege", Privileges.Luid) Then
+            AdjustTokenPrivileges(Token, False, Privileges, 0, IntPtr.Zero, IntPtr.Zero)
+        End If
     End Sub
 #End Region
 
@@ -460,12 +477,23 @@ Public Module modGeneral
     Public Const SW_RESTORE As Integer = 9
     Public Const GW_HWNDNEXT As Integer = 2
     Private Const EWX_SHUTDOWN As Integer = 1
+    Private Const TOKEN_ADJUST_PRIVILEGES As Integer = &H20
+    Private Const TOKEN_QUERY As Integer = &H8
+    Private Const SE_PRIVILEGE_ENABLED As Integer = 2
 
     Public Structure RECT
         Dim left As Integer
         Dim top As Integer
         Dim right As Integer
         Dim bottom As Integer
+    End Structure
+
+    ''' <summary>One privilege: its LUID sits 4 bytes in, as Windows lays it out.</summary>
+    <StructLayout(LayoutKind.Sequential, Pack:=4)>
+    Private Structure TOKEN_PRIVILEGES
+        Dim PrivilegeCount As Integer
+        Dim Luid As Long
+        Dim Attributes As Integer
     End Structure
 
     Public Structure APPBARDATA
@@ -498,6 +526,12 @@ Public Module modGeneral
     Public Declare Unicode Function SHChangeIconDialogW Lib "shell32.dll" Alias "#62" (ByVal hOwner As IntPtr, ByVal szFilename As String, ByVal Reserved As Integer, ByRef lpIconIndex As Integer) As Integer
     Public Declare Ansi Function SHChangeIconDialogA Lib "shell32.dll" Alias "#62" (ByVal hOwner As IntPtr, ByVal szFilename As String, ByVal Reserved As Integer, ByRef lpIconIndex As Integer) As Integer
     Public Declare Function SetSuspendState Lib "powrprof.dll" (ByVal Hibernate As Boolean, ByVal ForceCritical As Boolean, ByVal DisableWakeEvent As Boolean) As Boolean
+    Private Declare Function OpenProcessToken Lib "advapi32.dll" (ByVal ProcessHandle As IntPtr, ByVal DesiredAccess As Integer, ByRef TokenHandle As IntPtr) As Boolean
+    Private Declare Function AdjustTokenPrivileges Lib "advapi32.dll" (ByVal TokenHandle As IntPtr, ByVal DisableAllPrivileges As Boolean, ByRef NewState As TOKEN_PRIVILEGES, ByVal BufferLength As Integer, ByVal PreviousState As IntPtr, ByVal ReturnLength As IntPtr) As Boolean
+
+    <DllImport("advapi32.dll", CharSet:=CharSet.Ansi, EntryPoint:="LookupPrivilegeValueA")>
+    Private Function LookupPrivilegeValue(<MarshalAs(UnmanagedType.LPStr)> ByVal lpSystemName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpName As String, ByRef lpLuid As Long) As Boolean
+    End Function
 
     ' A Nothing class or window name must reach Windows as a null pointer.
     <DllImport("user32.dll", CharSet:=CharSet.Ansi, EntryPoint:="FindWindowA")>

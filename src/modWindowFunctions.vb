@@ -39,6 +39,11 @@ Module modWindowFunctions
         ShowStartButton(Not Hide)
 
         HideWallpaper(Hide)
+        HideSidebar(Hide)
+        HideMSNMsgr(Hide)
+        If Hide Then TurnOffDesktopItemLock()
+        ShowDesktopIcons(Not Hide)
+        ShowDesktop(Not Hide)
 
 
         ' The two rows of openWindows swap roles. A hide pass records the windows it hides in row

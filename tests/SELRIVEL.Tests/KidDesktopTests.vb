@@ -94,8 +94,11 @@ Public Class KidDesktopTests
         Assert.DoesNotContain(Calls, Function(c) c.Contains("Photos|"))
 
         Invoke(frmGlobalFLASHBackyard, "FlashPlayer_FlashCall", frmGlobalFLASHBackyard.FlashPlayer, New AxShockwaveFlashObjects._IShockwaveFlashEvents_FlashCallEvent("<invoke name=""Launch"" returntype=""xml""><arguments><string>Blocks</string></arguments></invoke>"))
+        ' While Blocks runs, a second Launch is ignored.
+        Invoke(frmGlobalFLASHBackyard, "FlashPlayer_FlashCall", frmGlobalFLASHBackyard.FlashPlayer, New AxShockwaveFlashObjects._IShockwaveFlashEvents_FlashCallEvent("<invoke name=""Launch"" returntype=""xml""><arguments><string>Zoo</string></arguments></invoke>"))
         WaitFor(Function() Not GameOpen)
         Assert.True(File.Exists(MyApp.CurrentGames("Blocks").FilePath & ".ran"))
+        Assert.False(File.Exists(MyApp.AppDirectory & "/SitesAllowed/Zoo.ran"))
         Assert.Contains("GameClosed", Calls(Calls.Count - 1))
 
         Invoke(frmGlobalFLASHBackyard, "FlashPlayer_FlashCall", frmGlobalFLASHBackyard.FlashPlayer, New AxShockwaveFlashObjects._IShockwaveFlashEvents_FlashCallEvent("<invoke name=""Exit"" returntype=""xml""><arguments></arguments></invoke>"))
@@ -114,6 +117,19 @@ Public Class KidDesktopTests
         ' A letter, and any event that is not HC_ACTION, goes on to the next hook.
         Assert.Equal(0, Keyboard.KeyboardCallback(HC_ACTION, 0, Letter))
         Assert.Equal(0, Keyboard.KeyboardCallback(-1, 0, AltTab))
+    End Sub
+
+    <Fact>
+    Public Sub KidsSideHidesTheDesktopAndTheControlPanelGivesItBack()
+        Const Advanced As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced"
+        StartWithKid(New cKids With {.FName = "Ivy", .LName = ""})
+        Assert.Equal(1, Microsoft.Win32.Registry.GetValue(Advanced, "HideIcons", Nothing))
+        ' A Ctrl+Alt+P left from the kids' side does not follow the parent into the control panel.
+        Keyboard.CtrlAltPDetected = True
+        SwitchToSettings()
+        Assert.Equal(0, Microsoft.Win32.Registry.GetValue(Advanced, "HideIcons", Nothing))
+        Assert.False(Keyboard.CtrlAltPDetected)
+        frmGlobalSettings.Hide()
     End Sub
 
     <Fact>
