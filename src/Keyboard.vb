@@ -85,7 +85,7 @@ Module Keyboard
         ByVal dwThreadId As Integer) As Integer
 
     Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Integer
-    Private Declare Function CallNextHookEx Lib "user32" (ByVal hHook As Integer, ByVal nCode As Integer, ByVal wParam As Integer, ByVal lParam As KBDLLHOOKSTRUCT) As Integer
+    Private Declare Function CallNextHookEx Lib "user32" (ByVal hHook As Integer, ByVal nCode As Integer, ByVal wParam As Integer, ByRef lParam As KBDLLHOOKSTRUCT) As Integer
 
     ''' <summary>
     ''' Returns True for keys to swallow. There is no LLKHF_UP test, so both the key-down and the
@@ -183,8 +183,8 @@ Module Keyboard
         End If
     End Sub
     Public Sub UnhookKeyboard()
-        ' KeyboardHandle keeps its value after this call, so Hooked() still returns True
-        ' afterwards.
+        ' KeyboardHandle is cleared, so Hooked() returns False afterwards.
         If Hooked() Then UnhookWindowsHookEx(KeyboardHandle)
+        KeyboardHandle = 0
     End Sub
 End Module

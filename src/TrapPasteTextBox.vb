@@ -18,6 +18,7 @@ Public Class TrapPasteTextBox
         CBoard = Clipboard.GetDataObject  'actually get the clipboard object into a iDataObject variable
 
         strClipBoard = CType(CBoard.GetData(DataFormats.Text), String)
+        If strClipBoard Is Nothing Then Exit Sub 'No text on the clipboard (an image or files): nothing to paste
 
         strClipBoard = UCase(strClipBoard)      'If there are any lowercase letters, make them uppercase
         strClipBoard = strClipBoard.Replace(" ", "")           'strip out any remaining spaces

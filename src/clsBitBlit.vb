@@ -42,8 +42,10 @@ Public NotInheritable Class clsBitBlit
 
         ' GetDC(0) gives the whole-screen context, so grabRect is read in screen coordinates and
         ' lands at 0,0 in the bitmap.
-        BitBlt(destHdc.ToInt32, 0, 0, grabRect.Width, grabRect.Height, GetDC(0), _
+        Dim screenHdc As Integer = GetDC(0)
+        BitBlt(destHdc.ToInt32, 0, 0, grabRect.Width, grabRect.Height, screenHdc, _
                                 grabRect.Left, grabRect.Top, BLITMODE.SrcCopy)
+        ReleaseDC(0, screenHdc)
 
         ' Release the HDC before disposing the Graphics; GDI+ drawing on the bitmap is blocked
         ' while it is held.

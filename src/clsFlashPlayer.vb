@@ -7,7 +7,7 @@ Public NotInheritable Class clsFlashPlayer
     Private Const WM_RBUTTONDOWN As Integer = &H204
     ''' <summary>
     ''' Right-button-down is swallowed before the base player sees it, so the Flash context menu
-    ''' never opens.
+    ''' never opens. Every other message reaches the player, also while its form is hidden.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         If Me.ContainingControl.Visible Then
@@ -17,8 +17,8 @@ Public NotInheritable Class clsFlashPlayer
                 '** And return so we do not play
                 Return
             End If
-            MyBase.WndProc(m)
         End If
+        MyBase.WndProc(m)
     End Sub
 
 End Class

@@ -22,7 +22,7 @@ Public NotInheritable Class clsPNGsFromIcon
 
     Public Sub CreateAllPNGfiles()
 
-        Dim arraySizes(3) As String ' ** 16 and 128 do not exist directly in the icon file themnselves.
+        Dim arraySizes(2) As String ' ** 16 and 128 do not exist directly in the icon file themnselves.
         arraySizes(0) = "32"
         arraySizes(1) = "48"
         arraySizes(2) = "256"
@@ -40,6 +40,7 @@ Public NotInheritable Class clsPNGsFromIcon
                         Dim BigImg As Image = GetBestImageFromIcon(Environment.ExpandEnvironmentVariables(_IconFile), _IconIndex, itm)
                         If Not IsNothing(BigImg) Then
                             BigImg.Save(MyApp.AppDirectory & "\" & _DestinationDirectory & "\" & _Name & itm & ".png", System.Drawing.Imaging.ImageFormat.Png)
+                            BigImg.Dispose()
                         Else
                             _Image.Save(MyApp.AppDirectory & "\" & _DestinationDirectory & "\" & _Name & itm & ".png", System.Drawing.Imaging.ImageFormat.Png)
                         End If

@@ -24,7 +24,9 @@ Public Class frmBackyard
             'we are ok
         Else
             'shrink the background image to the correct size 
-            bm = ShrinkImage(bm, MyApp.ScreenW, MyApp.ScreenH, True)
+            Using Unshrunk As Bitmap = bm
+                bm = ShrinkImage(Unshrunk, MyApp.ScreenW, MyApp.ScreenH, True)
+            End Using
         End If
 
         Using g As Graphics = Graphics.FromImage(bm)
@@ -600,7 +602,7 @@ Public Class frmBackyard
         Dim w As Integer = Screen.PrimaryScreen.Bounds.Width
         Dim h As Integer = Screen.PrimaryScreen.Bounds.Height
         ' The form is sized to the primary screen and placed at the bottom of the window stack.
-        SetWindowPos(MyWindowHandle, HWND_BOTTOM, 0, 0, w, h, -1) 'use HWND_BOTTOM to place it way at the bottom of the stack of windows.
+        SetWindowPos(MyWindowHandle, HWND_BOTTOM, 0, 0, w, h, 0) 'use HWND_BOTTOM to place it way at the bottom of the stack of windows.
     End Sub
 
     Private Sub frmBackyard_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

@@ -114,8 +114,9 @@ Public Class frmBrowser
     End Sub
     Private Sub WebBrowser1_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser1.ProgressChanged
         ' Maximum is set before Value so Value is not checked against the old range.
-        ProgressBar1.Maximum = CInt(e.MaximumProgress)
-        ProgressBar1.Value = CInt(e.CurrentProgress)
+        ' CurrentProgress is -1 when the download ends, and may pass a MaximumProgress of 0.
+        ProgressBar1.Maximum = CInt(Math.Max(e.MaximumProgress, 0))
+        ProgressBar1.Value = CInt(Math.Min(Math.Max(e.CurrentProgress, 0), ProgressBar1.Maximum))
     End Sub
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         ' DocumentCompleted also fires for frames and for the blank document set in Load. The
@@ -199,8 +200,6 @@ Public Class frmBrowser
         If DownloadFile(icoURL, LocalFile) Then
             'Get the Favicon ico file
             Fav32x32 = modShortcuts.ImageFromIco(LocalFile, 0)
-            'Delete the local file download
-            File.Delete(LocalFile)
             If Not Fav32x32 Is Nothing Then
                 radioFav.Enabled = True
                 ' Moves the preview to the 32 pixel position. The favicon option is enabled here
@@ -209,6 +208,8 @@ Public Class frmBrowser
                 RefreshPreviewIcon(TrackBar.Value)
             End If
         End If
+        'Delete the local file download, or the empty file a failed one leaves
+        File.Delete(LocalFile)
     End Sub
 
     Private Sub CreatePB_URL()
@@ -581,6 +582,8 @@ Public Class frmBrowser
         Dim br As New SolidBrush(Color.FromArgb(80, pnlCaptureThumbnail.BackColor))
         rect = New Rectangle(0, 0, pboxScreenGrab.Width, pboxScreenGrab.Height)
         e.Graphics.FillRectangle(br, rect)
+        br.Dispose()
+        p.Dispose()
     End Sub
 
     Private Sub LinkCaptureThumbnail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkCaptureThumbnail.LinkClicked

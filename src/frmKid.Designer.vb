@@ -128,7 +128,7 @@ Partial Class frmKid
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.Filter = """Picture Files|*.gif;*.jpg;*.jpeg;*.png;*.bmp;*.ico;*.wmf;*.emf|All files|*.*"""
+        Me.OpenFileDialog1.Filter = "Picture Files|*.gif;*.jpg;*.jpeg;*.png;*.bmp;*.ico;*.wmf;*.emf|All files|*.*"
         '
         'lblPicture
         '

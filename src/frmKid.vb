@@ -342,7 +342,8 @@ Public Class frmKid
                 .VideoScale = 100
                 .VideoX = -1
                 .VideoY = -1
-                If System.IO.File.Exists(_ImagePath) Then
+                ' The copy is loaded, so a picture that could not be copied into KidPictures is left out.
+                If System.IO.File.Exists(_ImagePath) AndAlso System.IO.File.Exists(KidDir & "\" & System.IO.Path.GetFileName(_ImagePath)) Then
                     .ImagePath = KidDir & "\" & System.IO.Path.GetFileName(_ImagePath)
                     .Image = System.Drawing.Image.FromFile(.ImagePath)
                     .Image = ShrinkImage(.Image, 100, 108, True)
@@ -395,7 +396,8 @@ Public Class frmKid
                 .ShowMusic = _ShowMusic
                 .ShowVideos = _ShowVideos
                 .ShowIntro = _ShowIntro
-                If System.IO.File.Exists(_ImagePath) Then
+                ' The copy is loaded, so a picture that could not be copied into KidPictures is left out.
+                If System.IO.File.Exists(_ImagePath) AndAlso System.IO.File.Exists(KidDir & "\" & System.IO.Path.GetFileName(_ImagePath)) Then
                     .ImagePath = KidDir & "\" & System.IO.Path.GetFileName(_ImagePath)
                     .Image = System.Drawing.Image.FromFile(.ImagePath)
                     .Image = ShrinkImage(.Image, 100, 108, True)

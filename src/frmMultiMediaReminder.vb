@@ -28,6 +28,7 @@ Public Class frmMultiMediaReminder
         ' Gradient runs left to right, LightSteelBlue to White, across the client width.
         Dim lgbMyBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(ClientSize.Width, 0), Color.LightSteelBlue, Color.White)
         e.Graphics.FillRectangle(lgbMyBrush, Me.ClientRectangle)
+        lgbMyBrush.Dispose()
     End Sub
 
 #End Region

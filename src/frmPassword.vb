@@ -24,6 +24,7 @@ Public Class frmPassword
         MyBase.OnPaint(e)
         Dim lgbMyBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(ClientSize.Width, 0), Color.LightSteelBlue, Color.White)
         e.Graphics.FillRectangle(lgbMyBrush, Me.ClientRectangle)
+        lgbMyBrush.Dispose()
     End Sub
 
 #End Region

@@ -26,6 +26,7 @@ Public Class frmReminder
         g = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(ClientSize.Width, 0), Color.LightSteelBlue, Color.White)
 
         e.Graphics.FillRectangle(g, ClientRectangle)
+        g.Dispose()
     End Sub
 
 

@@ -675,8 +675,8 @@ Partial Public Class frmSettings 'ControlPanel
                     End If
                 End If
 
-                '(key, imageindex)
-                ListViewApps.Items.Add(OneGame.Title, i)
+                '(text, imagekey): a title with no image in the list shows none
+                ListViewApps.Items.Add(OneGame.Title, OneGame.Title)
                 i += 1  'Increment key value by one...
             End If
         Next

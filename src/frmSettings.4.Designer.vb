@@ -907,6 +907,7 @@ Partial Class frmSettings
         Me.tboxWinPassword.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tboxWinPassword.Location = New System.Drawing.Point(213, 69)
         Me.tboxWinPassword.Name = "tboxWinPassword"
+        Me.tboxWinPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.tboxWinPassword.Size = New System.Drawing.Size(140, 20)
         Me.tboxWinPassword.TabIndex = 4
         '

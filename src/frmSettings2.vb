@@ -300,6 +300,7 @@ Partial Public Class frmSettings
                     txtFLVurl.Text = ""
                     lblDownloadStatus.Text = ""
                     btnDownloadFLV.Enabled = False
+                    GoHourGlass(False)
                     Exit Sub
                 End If
             Else
@@ -308,6 +309,7 @@ Partial Public Class frmSettings
                 lblDownloadStatus.Text = ""
                 MsgBox("The webpage address was not valid.  Please make sure you use the address of the page showing the Flash Video.", MsgBoxStyle.OkOnly, "Invalid URL")
                 btnDownloadFLV.Enabled = False
+                GoHourGlass(False)
                 Exit Sub
             End If
         End If
@@ -373,6 +375,8 @@ Partial Public Class frmSettings
     ''' "&amp;l=30" and "&amp;t=XY". sTitle becomes "Cats" after its last character is dropped.
     ''' </summary>
     Private Function youtubecatch(ByVal url As String) As String
+        ' A page without the start marker, the ";" or one of the parameters goes to NotFound.
+        On Error GoTo NotFound
         'calls getContent function and passing YouTube Video URL as parameter.
         Dim strHTML As String = getContent(url)
 
@@ -385,8 +389,7 @@ Partial Public Class frmSettings
             'crosscheck the end of the string which we are looking for.
             Dim sEndText As String = ";"
 
-            ' The page must contain the start marker followed later by a ";". The parsing below
-            ' has no fallback when either is absent.
+            ' The page must contain the start marker followed later by a ";".
             nStartPos = strHTML.IndexOf(sStrtText, StringComparison.CurrentCultureIgnoreCase)
             nEndPos = strHTML.IndexOf(sEndText, nStartPos, StringComparison.CurrentCultureIgnoreCase)
 
@@ -408,6 +411,9 @@ Partial Public Class frmSettings
             Return ""
         End If
 
+NotFound:
+        MsgBox("No Flash Video was found on that page.", MsgBoxStyle.Critical, "Flash Video Download")
+        Return ""
     End Function
 
     ''' <summary>
@@ -460,6 +466,7 @@ Partial Public Class frmSettings
             url = url.Replace("totlol.com", "youtube.com")
             Dim startPos As Integer = url.IndexOf("watch/")
             Dim endPos As Integer = url.IndexOf("/", startPos + 6)
+            If endPos < 0 Then endPos = url.Length 'no slash after the video id
             url = Microsoft.VisualBasic.Left(url, endPos)
             url = url.Replace("watch/", "watch?v=")
         End If
@@ -507,7 +514,12 @@ Partial Public Class frmSettings
             ProgressBarFlvDownload.Value = 0
             ' Clearing txtFLVurl above already disables the button through TextChanged.
             btnDownloadFLV.Enabled = False
-            MsgBox("Download successful", MsgBoxStyle.OkOnly, "Flash Video Download")
+            If e.Error Is Nothing Then
+                MsgBox("Download successful", MsgBoxStyle.OkOnly, "Flash Video Download")
+            Else
+                lblDownloadStatus.Text = "Download failed"
+                MsgBox("Download failed: " & e.Error.Message, MsgBoxStyle.Exclamation, "Flash Video Download")
+            End If
         End If
     End Sub
 
@@ -518,9 +530,13 @@ Partial Public Class frmSettings
     End Sub
 
     Public Sub UpdateProgressBar(ByVal amount As Double, ByVal maximum As Double)
+        ' A total of -1 means the server sent no length: the bar then follows the bytes received.
+        If maximum < 0 Then maximum = amount
         ' Maximum is set before Value so that the new Value is checked against the new range.
         ProgressBarFlvDownload.Maximum = maximum
         ProgressBarFlvDownload.Value = amount
+        ' Nothing received yet gives no time estimate.
+        If amount = 0 Then Exit Sub
 
         ' Estimated seconds remaining
         Dim elapsedSeconds As Integer = CInt((Date.Now - DownloadStartTime).TotalSeconds / ProgressBarFlvDownload.Value * (ProgressBarFlvDownload.Maximum - ProgressBarFlvDownload.Value))
@@ -610,8 +626,8 @@ Partial Public Class frmSettings
                 ' Appending "" turns a Nothing result into an empty string.
                 currVersion = updateService.GetCurrentVersion(1) & ""
 
-                'Compare the most current SELRIVEL version with the version we are running now
-                If Application.ProductVersion.ToString < currVersion Then
+                'Compare the most current SELRIVEL version with the version we are running now, part by part
+                If New Version(Application.ProductVersion) < New Version(currVersion) Then
                     MsgBox("A newer version is available (Version " & currVersion & ").  To update your software, please visit www.BribeBex.example/Support.aspx", MsgBoxStyle.Information, "Update Available")
                     ' A failure to open the browser is ignored, since the message box already gave
                     ' the address.

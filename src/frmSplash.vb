@@ -15,10 +15,10 @@ Public Class frmSplash
         Me.Update()
 
         Cursor.Current = Cursors.WaitCursor
-        ' Only the leading character of the OSVersion string is compared with 6. Without
+        ' The major version (the OSVersion text before its first dot) is compared with 6. Without
         ' administrator rights the form closes before the logo is loaded or the chime worker
         ' starts.
-        If CInt(Strings.Left(My.Computer.Info.OSVersion, 1)) >= 6 And Not New System.Security.Principal.WindowsPrincipal(System.Security.Principal.WindowsIdentity.GetCurrent()).IsInRole(System.Security.Principal.WindowsBuiltInRole.Administrator) Then
+        If CInt(Split(My.Computer.Info.OSVersion, ".")(0)) >= 6 And Not New System.Security.Principal.WindowsPrincipal(System.Security.Principal.WindowsIdentity.GetCurrent()).IsInRole(System.Security.Principal.WindowsBuiltInRole.Administrator) Then
             Me.Close()
             Exit Sub
         End If
@@ -36,7 +36,7 @@ Public Class frmSplash
     End Sub
 
     Private Sub LoadAndSizeLogos(Optional ByVal ShowStatus As Boolean = False)
-        Dim CustomerPicture As String = MyApp.AppDirectory & "Customer.jpg"
+        Dim CustomerPicture As String = MyApp.AppDirectory & "\Customer.jpg"
         If System.IO.File.Exists(CustomerPicture) Then
             Dim pic As Bitmap = New Bitmap(My.Resources.PB_Logo)
             Dim CustPic As New Bitmap(CustomerPicture)
@@ -62,7 +62,7 @@ Public Class frmSplash
             'if the combined images size is taller than window, then rescale
             If CustPic.Height + pic.Height > Screen.GetBounds(Me).Height Then
                 ' Both images are scaled by the same factor so their relative sizes are kept.
-                percent = System.Math.Sqrt(Screen.GetBounds(Me).Height / (CustPic.Height + pic.Height))
+                percent = Screen.GetBounds(Me).Height / (CustPic.Height + pic.Height)
                 newW = CustPic.Width * percent
                 newH = CustPic.Height * percent
                 CustPic = ShrinkImage(CustPic, newW, newH, True)
@@ -73,7 +73,7 @@ Public Class frmSplash
 
             'if the combined images size is wider than window, then rescale
             If CustPic.Width + pic.Width > Screen.GetBounds(Me).Width Then
-                percent = System.Math.Sqrt(Screen.GetBounds(Me).Width / (CustPic.Width + pic.Width))
+                percent = Screen.GetBounds(Me).Width / (CustPic.Width + pic.Width)
                 newW = CustPic.Width * percent
                 newH = CustPic.Height * percent
                 CustPic = ShrinkImage(CustPic, newW, newH, True)
@@ -97,6 +97,9 @@ Public Class frmSplash
             gr2.DrawImage(CustPic, CustDesiredSize)
             gr2.DrawImage(pic, DesiredSize)
             Me.pnlLogo.BackgroundImage = picDrawing
+            gr2.Dispose()
+            CustPic.Dispose()
+            pic.Dispose()
         Else
             Me.pnlLogo.BackgroundImage = My.Resources.PB_Logo
             If ShowStatus Then Status(10)

@@ -66,8 +66,7 @@ Public Class frmStartMenuApps
 				strStartMenu = Strings.Left(strStartMenu, InStr(strStartMenu, "Application Data") - 1)
 				strStartMenu = strStartMenu & "Start Menu"
 			Case "6"
-				strStartMenu = My.Computer.FileSystem.SpecialDirectories.Programs
-				strStartMenu = Strings.Left(strStartMenu, InStr(strStartMenu, "Programs") - 1)
+				strStartMenu = Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu)
 		End Select
 		' Any other OS value leaves the path empty, so only the user Programs folder is scanned,
 		' with the full 80 share.
@@ -96,9 +95,9 @@ Public Class frmStartMenuApps
 
 		objWork = New DirectoryInfo(strFolderPath)
 		arrWork = objWork.GetDirectories
-		' The share is split among subfolders. For example, 40 with 5 subfolders gives 10 each.
+		' The share is split among subfolders. For example, 40 with 5 subfolders gives 8 each.
 		' The bar is capped at 80 to leave room for LoadApps.
-		If UBound(arrWork) > 0 Then PctOfWhole = CInt(PctOfWhole / UBound(arrWork))
+		If arrWork.Length > 0 Then PctOfWhole = CInt(PctOfWhole / arrWork.Length)
 		For Each objSubfolder In arrWork
 			Call EnumFolders(objSubfolder.FullName, intDepth + 1, PctOfWhole)
 			Call EnumFiles(objSubfolder.FullName)

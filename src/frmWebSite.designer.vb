@@ -87,7 +87,7 @@ Partial Class frmWebSite
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.Filter = """Picture Files|*.gif;*.jpg;*.jpeg;*.png;*.bmp;*.ico;*.wmf;*.emf|All files|*.*"""
+        Me.OpenFileDialog1.Filter = "Picture Files|*.gif;*.jpg;*.jpeg;*.png;*.bmp;*.ico;*.wmf;*.emf|All files|*.*"
         '
         'tboxSiteName
         '

@@ -49,10 +49,13 @@ Public Class frmWebSite
             testFname = Trim(testFname.Replace(s(i), ""))
         Next i
 
-        ' When every character was stripped, the old name stands and no file or kid list is
-        ' touched.
+        ' When every character was stripped, the old name stands: no file or kid list is touched,
+        ' and only the settings are written.
         If testFname.Length = 0 Then ' just use the old name
             testFname = oldFname
+            ini = New cIniFile(MyApp.AppDirectory & "\SitesAllowed\" & oldFname & ".PB_URL")
+            ini.WriteBoolean("Settings", "BlockPopUps", chkBlockPopUps.Checked)
+            ini.WriteBoolean("Settings", "MaintainDomain", chkBlockDomainChange.Checked)
         Else
             ' Holds the SitesAllowed folder path for now.
             newIconName = MyApp.AppDirectory & "\SitesAllowed"
@@ -60,7 +63,8 @@ Public Class frmWebSite
             newFullFileName = newIconName & "\" & testFname & ".PB_URL"
 
             If testFname <> oldFname Then
-                Do While File.Exists(newFullFileName) = True
+                ' A change of case alone finds the site's own file, which is no clash.
+                Do While File.Exists(newFullFileName) = True And UCase(newFullFileName) <> UCase(oldIconName)
                     ' Drops the 7-character ".PB_URL" and appends "(copy)" until the name is free,
                     ' e.g. "Zoo.PB_URL" taken gives "Zoo(copy).PB_URL", then
                     ' "Zoo(copy)(copy).PB_URL".
@@ -74,9 +78,9 @@ Public Class frmWebSite
             '  Move the Icon file if need be....
             oldFullFileName = Strings.Left(oldIconName, oldIconName.Length - 7) & ".ico"
             newIconName = Strings.Left(newFullFileName, newFullFileName.Length - 7) & ".ico"
-            ' The paths are equal when the title is unchanged; File.Move fails if the target
-            ' exists, so any icon already there is deleted first.
-            If oldFullFileName <> newIconName Then
+            ' The paths are equal, case aside, when only the title's case changed; File.Move fails
+            ' if the target exists, so any icon already there is deleted first.
+            If UCase(oldFullFileName) <> UCase(newIconName) Then
                 If File.Exists(oldFullFileName) Then
                     If File.Exists(newIconName) Then
                         File.Delete(newIconName)

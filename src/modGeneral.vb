@@ -519,6 +519,7 @@ Public Module modGeneral
     Public Declare Function DeleteMenu Lib "user32.dll" (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Integer) As Integer
     Public Declare Function SetParent Lib "user32.dll" (ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
     Public Declare Function GetDC Lib "user32.dll" (ByVal hWnd As Integer) As Integer
+    Public Declare Function ReleaseDC Lib "user32.dll" (ByVal hWnd As Integer, ByVal hDC As Integer) As Integer
     Public Declare Function ExitWindowsEx Lib "user32.dll" (ByVal uFlags As Integer, ByVal dwReason As Integer) As Integer
     Public Declare Function BitBlt Lib "gdi32.dll" (ByVal hDestDC As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As Integer, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
     Public Declare Function AddFontMemResourceEx Lib "gdi32.dll" (ByVal pbFont As IntPtr, ByVal cbFont As Integer, ByVal pdv As IntPtr, ByRef pcFonts As Integer) As IntPtr

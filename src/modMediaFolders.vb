@@ -54,9 +54,13 @@ Module modMediaFolders
                 childNode.Name = subDir.FullName
 
                 rootNode.Nodes.Add(childNode)
-                If subDir.GetDirectories.Length > 0 Then
-                    AddDirectory(childNode, subDir.FullName, fileFilter)
-                End If
+                ' A subfolder that can't be read keeps its node, and its siblings are still added.
+                Try
+                    If subDir.GetDirectories.Length > 0 Then
+                        AddDirectory(childNode, subDir.FullName, fileFilter)
+                    End If
+                Catch
+                End Try
             Next subDir
 
         Catch
@@ -193,7 +197,7 @@ Module modMediaFolders
         For Each curnode In nodeList
             ' Swaps the root label for the disk path, for example "My Music\Live" becomes MyMusic
             ' & "\Live".
-            sel.Add(Replace(curnode.Attributes.Item(2).InnerText, actRoot, root))
+            sel.Add(Replace(curnode.Attributes.Item(2).InnerText, actRoot, root, 1, 1))
         Next
         Return sel
     End Function
@@ -378,9 +382,9 @@ Module modMediaFolders
                     Return New Size(0, 0)
                 End If
 
-                'Check whether this segment is the Start Of Frame marker.
-                'Exit the loop if so.
-                If buff(1) = &HC0 Then
+                'Check whether this segment is a Start Of Frame marker (C0 to CF, bar C4, C8
+                'and CC: baseline, extended, progressive, lossless...).  Exit the loop if so.
+                If buff(1) >= &HC0 And buff(1) <= &HCF And buff(1) <> &HC4 And buff(1) <> &HC8 And buff(1) <> &HCC Then
                     Exit Do
                 End If
 

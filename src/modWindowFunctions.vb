@@ -177,8 +177,8 @@ Module modWindowFunctions
         Taskbar = FindWindow("Shell_traywnd", "")
 
         If show = True Then
-            ' Hiding sets TaskbarSizeMove to 1. Here it is set back to 0 only when a hide pass
-            ' found it non-zero, which includes the case where the value was missing.
+            ' Hiding sets TaskbarSizeMove to 1 (unlocked). Here it is set back to 0 only when a hide
+            ' pass found it 0, so a taskbar the user left unlocked stays unlocked.
             If TaskBarLockedAtStart = True Then
                 Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSizeMove", 0)
             End If
@@ -217,7 +217,7 @@ Module modWindowFunctions
             SystemParametersInfo(47, 0, kids, 2)
 
         Else
-            If CBool(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSizeMove", 1)) Then
+            If Not CBool(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSizeMove", 1)) Then
                 Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSizeMove", 1)
                 TaskBarLockedAtStart = True
             End If
