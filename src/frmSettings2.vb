@@ -627,7 +627,7 @@ NotFound:
                 currVersion = updateService.GetCurrentVersion(1) & ""
 
                 'Compare the most current SELRIVEL version with the version we are running now, part by part
-                If New Version(Application.ProductVersion) < New Version(currVersion) Then
+                If My.Application.Info.Version < New Version(currVersion) Then
                     MsgBox("A newer version is available (Version " & currVersion & ").  To update your software, please visit www.BribeBex.example/Support.aspx", MsgBoxStyle.Information, "Update Available")
                     ' A failure to open the browser is ignored, since the message box already gave
                     ' the address.

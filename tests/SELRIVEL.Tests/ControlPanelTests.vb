@@ -37,6 +37,23 @@ Public Class ControlPanelTests
         LoadSettingsFromXML()
         Assert.Equal("Ann", MyApp.Kids(1).FName)
         Assert.NotNull(MyApp.Kids(1).Image)
+
+        ' A picture that can't be copied into KidPictures (a file stands in its place) is left out.
+        Directory.Delete(MyApp.AppDirectory & "/KidPictures", True)
+        File.WriteAllText(MyApp.AppDirectory & "/KidPictures", "")
+        Dim Picture As String = Path.Combine(Path.GetTempPath(), "Cy.png")
+        Using Bmp As New Bitmap(8, 8)
+            Bmp.Save(Picture)
+        End Using
+        Using PictureDialog As New frmKid
+            PictureDialog.Init(True, True, MyApp.Kids)
+            PictureDialog.Show()
+            PictureDialog.tboxFName.Text = "Cy"
+            PictureDialog.GetType().GetField("_ImagePath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(PictureDialog, Picture)
+            PictureDialog.btnSave.PerformClick()
+        End Using
+        Assert.Equal("Cy", MyApp.Kids(2).FName)
+        Assert.Equal("", MyApp.Kids(2).ImagePath)
     End Sub
 
     <Fact>
@@ -122,6 +139,12 @@ Public Class ControlPanelTests
         Assert.True(New cIniFile(Renamed).GetBoolean("Settings", "BlockPopUps", False))
         Assert.False(New cIniFile(Renamed).GetBoolean("Settings", "MaintainDomain", True))
         Assert.Equal("""Zoo Animals""", Kid.BlockedSites)
+
+        ' The Add Site browser's progress at a download's end (-1 of 0) keeps its bar in range.
+        Using Browser As New frmBrowser
+            Invoke(Browser, "WebBrowser1_ProgressChanged", Browser.WebBrowser1, New WebBrowserProgressChangedEventArgs(-1, 0))
+            Assert.Equal(0, Browser.ProgressBar1.Value)
+        End Using
     End Sub
 
     <Fact>
@@ -130,6 +153,7 @@ Public Class ControlPanelTests
         Dim Panel As New frmSettings
         If True Then
             Panel.LoadControlPanelValuesFrom_MyApp()
+            Assert.Equal("*"c, Panel.tboxWinPassword.PasswordChar)
             Assert.True(Panel.radioManual.Checked)
             Assert.True(Panel.radioNoExit.Checked)
             Assert.False(Panel.grpShutDown.Enabled)
@@ -166,6 +190,43 @@ Public Class ControlPanelTests
             Answer.Dispose()
             Assert.NotEqual("", Shown)
             Assert.Equal("", Panel.txtFLVurl.Text)
+
+            ' The other site's link is taken without a slash after the video id.
+            Assert.Equal("http://youtube.com/watch?v=abc123", Invoke(Panel, "convertYouTubeURL", "http://www.totlol.com/watch/abc123"))
+            ' A page without the video's parameters is reported, not a crash.
+            Dim Page As New Net.HttpListener
+            Page.Prefixes.Add("http://127.0.0.1:" & FreePort() & "/")
+            Page.Start()
+            Page.BeginGetContext(Sub(r)
+                                     Dim Context As Net.HttpListenerContext = Page.EndGetContext(r)
+                                     Dim Body As Byte() = Text.Encoding.UTF8.GetBytes("<html>No video here</html>")
+                                     Context.Response.OutputStream.Write(Body, 0, Body.Length)
+                                     Context.Response.Close()
+                                 End Sub, Nothing)
+            Answer = WhenDialogShows(Sub(f)
+                                         Shown = f.Text
+                                         ClickButton(f, "OK")
+                                     End Sub)
+            Assert.Equal("", Invoke(Panel, "youtubecatch", Page.Prefixes(0)))
+            Answer.Dispose()
+            Page.Close()
+            Assert.Equal("Flash Video Download", Shown)
+
+            ' Progress before any byte, and a download of unknown length, keep the bar in range.
+            Panel.UpdateProgressBar(0, 1000)
+            Panel.UpdateProgressBar(500, -1)
+            Assert.Equal(500, Panel.ProgressBarFlvDownload.Value)
+            ' A failed download is reported as failed.
+            Dim Web As Net.WebClient = Panel.GetType().GetProperty("web", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Panel)
+            Shown = ""
+            Answer = WhenDialogShows(Sub(f)
+                                         Shown = f.Text & ": " & Panel.lblDownloadStatus.Text
+                                         ClickButton(f, "OK")
+                                     End Sub)
+            Web.DownloadFileAsync(New Uri("http://127.0.0.1:" & FreePort() & "/video.flv"), Path.GetTempFileName())
+            WaitFor(Function() Shown <> "")
+            Answer.Dispose()
+            Assert.Equal("Flash Video Download: Download failed", Shown)
             Panel.Hide()
         End If
     End Sub
@@ -178,6 +239,24 @@ Public Class ControlPanelTests
             Panel.Show()
             Assert.StartsWith("Version: ", Panel.lblVersion.Text)
             Assert.Equal("S/N: ABCDE-FGHIJ", Panel.lblSerialNumber.Text)
+
+            ' Versions are compared part by part: 10.0.0 is newer than 2.0.0.
+            Dim Url As String = Global.SELRIVEL.My.MySettings.Default("SELRIVEL_com_bribebex_www_BELNEFEN")
+            Dim Port As Integer = FreePort()
+            Dim Server As Net.HttpListener = LicenceServer.Start(Port, "10.0.0")
+            Global.SELRIVEL.My.MySettings.Default("SELRIVEL_com_bribebex_www_BELNEFEN") = "http://127.0.0.1:" & Port & "/RMA/BELNEFEN.asmx"
+            MyApp.IsConnected = True
+            Panel.TabControl.SelectedTab = Panel.TabPageAbout
+            Dim Shown As String = ""
+            Dim Answer As Timer = WhenDialogShows(Sub(f)
+                                                      Shown = f.Text
+                                                      ClickButton(f, "OK")
+                                                  End Sub)
+            Panel.btnCheckForUpdates.PerformClick()
+            Answer.Dispose()
+            Server.Close()
+            Global.SELRIVEL.My.MySettings.Default("SELRIVEL_com_bribebex_www_BELNEFEN") = Url
+            Assert.Equal("Update Available", Shown)
             Panel.Hide()
         End If
     End Sub

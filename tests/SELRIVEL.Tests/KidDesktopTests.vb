@@ -122,6 +122,8 @@ Public Class KidDesktopTests
     <Fact>
     Public Sub KidsSideHidesTheDesktopAndTheControlPanelGivesItBack()
         Const Advanced As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced"
+        ' The parent's taskbar is unlocked (TaskbarSizeMove 1).
+        Microsoft.Win32.Registry.SetValue(Advanced, "TaskbarSizeMove", 1)
         StartWithKid(New cKids With {.FName = "Ivy", .LName = ""})
         Assert.Equal(1, Microsoft.Win32.Registry.GetValue(Advanced, "HideIcons", Nothing))
         ' A Ctrl+Alt+P left from the kids' side does not follow the parent into the control panel.
@@ -129,6 +131,7 @@ Public Class KidDesktopTests
         SwitchToSettings()
         Assert.Equal(0, Microsoft.Win32.Registry.GetValue(Advanced, "HideIcons", Nothing))
         Assert.False(Keyboard.CtrlAltPDetected)
+        Assert.Equal(1, Microsoft.Win32.Registry.GetValue(Advanced, "TaskbarSizeMove", Nothing))
         frmGlobalSettings.Hide()
     End Sub
 

@@ -97,6 +97,18 @@ Public Class SharedCodeTests
         Assert.Equal(2, SaveItemsToXML(MyApp.AppDirectory & "/Interactive/MusicFolders.xml", MyApp.AppDirectory & "/Interactive/Music.xml", MusicType.Music))
         Assert.Equal(2, XMLFileNodeCount(MusicType.Music))
         Assert.Equal(0, XMLFileNodeCount(MusicType.Videos))
+
+        ' A progressive JPEG (SOI, a JFIF segment, then SOF2 for 640x480) is listed with its size.
+        Dim Pictures As String = My.Computer.FileSystem.SpecialDirectories.MyPictures
+        Directory.CreateDirectory(Pictures & "/Trip")
+        File.WriteAllBytes(Pictures & "/Trip/p.jpg", New Byte() {&HFF, &HD8, &HFF, &HE0, 0, 16, &H4A, &H46, &H49, &H46, 0, 1, 1, 0, 0, 1, 0, 1, 0, 0, &HFF, &HC2, 0, 17, 8, 1, &HE0, 2, &H80, 3})
+        Using Tree As New TreeView
+            LoadFoldersFromFS(Tree, MusicType.Pictures)
+            TickNodes(True, Tree.Nodes.Find(Pictures & "/Trip", True)(0))
+            SaveFoldersToXML(Tree, MyApp.AppDirectory & "/Interactive/PhotoFolders.xml")
+        End Using
+        Assert.Equal(1, SaveItemsToXML(MyApp.AppDirectory & "/Interactive/PhotoFolders.xml", MyApp.AppDirectory & "/Interactive/Photos.xml", MusicType.Pictures))
+        Assert.Contains("width=""640"" height=""480""", File.ReadAllText(MyApp.AppDirectory & "/Interactive/Photos.xml"))
     End Sub
 
     <Fact>

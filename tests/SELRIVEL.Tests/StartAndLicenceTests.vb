@@ -8,10 +8,7 @@ Public Class StartAndLicenceTests
     Public Sub New()
         FreshProgram()
         If Server Is Nothing Then
-            Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            Probe.Start()
-            Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
-            Probe.Stop()
+            Dim Port As Integer = FreePort()
             Server = LicenceServer.Start(Port, "9.9.9")
             MySettings.Default("SELRIVEL_com_bribebex_www_BELNEFEN") = "http://127.0.0.1:" & Port & "/RMA/BELNEFEN.asmx"
         End If
@@ -29,11 +26,16 @@ Public Class StartAndLicenceTests
 
     <Fact>
     Public Sub StartShowsSplashThenActivationWizard()
+        ' A customer's picture in the program's folder is drawn above the logo, screen-sized.
+        Using Picture As New Bitmap(40, 30)
+            Picture.Save(MyApp.AppDirectory & "/Customer.jpg", Imaging.ImageFormat.Jpeg)
+        End Using
         MyProject.Forms.frmSplash.Show()
+        File.Delete(MyApp.AppDirectory & "/Customer.jpg")
         Dim Splash As frmSplash = MyProject.Forms.frmSplash
         Assert.Equal("Initializing...", Splash.lblStatus.Text)
         Assert.Equal(15, Splash.ProgressBar1.Value)
-        Assert.NotNull(Splash.pnlLogo.BackgroundImage)
+        Assert.Equal(SystemInformation.PrimaryMonitorSize, Splash.pnlLogo.BackgroundImage.Size)
         Using Wizard As New frmActivation
             Wizard.Show()
             Assert.True(Splash.IsDisposed OrElse Not Splash.Visible)
@@ -52,6 +54,10 @@ Public Class StartAndLicenceTests
             Assert.Equal("ABCDE", First.Text)
             Assert.Equal("UVWXY", Wizard.tboxSN5.Text)
             Assert.False(Wizard.btnNext.Enabled)
+            ' A clipboard with no text (an image) pastes nothing.
+            Clipboard.SetImage(New Bitmap(8, 8))
+            Invoke(First, "WndProc", Message.Create(First.Handle, &H302, IntPtr.Zero, IntPtr.Zero))
+            Assert.Equal("ABCDE", First.Text)
         End Using
     End Sub
 

@@ -11,6 +11,7 @@ Module TestHelpers
             If Directory.Exists(Path.Combine(MyApp.AppDirectory, Folder)) Then Directory.Delete(Path.Combine(MyApp.AppDirectory, Folder), True)
         Next
         File.Delete(Path.Combine(MyApp.AppDirectory, "Settings.xml"))
+        File.Delete(Path.Combine(MyApp.AppDirectory, "KidPictures")) ' a file left in its place
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(RegistryKey, False)
         MyApp.Kids = New Collection
         MyApp.MasterListofApps = New Collection
@@ -68,10 +69,18 @@ Module TestHelpers
         End While
     End Sub
 
-    ''' <summary>Calls a form's private handler, as a click on it would.</summary>
-    Public Sub Invoke(ByVal Target As Object, ByVal Method As String, ParamArray Args() As Object)
-        Target.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(Target, Args)
-    End Sub
+    ''' <summary>Calls a form's private handler, as a click on it would, and gives its result.</summary>
+    Public Function Invoke(ByVal Target As Object, ByVal Method As String, ParamArray Args() As Object) As Object
+        Return Target.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(Target, Args)
+    End Function
+
+    ''' <summary>A port on 127.0.0.1 that nothing listens on.</summary>
+    Public Function FreePort() As Integer
+        Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Probe.Start()
+        FreePort = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
+        Probe.Stop()
+    End Function
 
     ''' <summary>A program shortcut in AppsAllowed for an executable script that notes its arguments.</summary>
     Public Function MakeProgram(ByVal Title As String) As String
