@@ -1,15 +1,11 @@
 Imports System.IO.Path
-Imports Objects.SitesBusinessLayer
 Imports Microsoft.VisualBasic
-Imports Objects.ApplicationsBusinessLayer
 Imports System.Web
 Imports System.Runtime.InteropServices
-Imports IconLib
 Imports Microsoft.Win32
 Imports System.drawing
 Imports System.drawing.drawing2d
 Imports System.ComponentModel
-Imports Objects.GlobalFunctions
 
 Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form
