@@ -145,7 +145,7 @@ Public Class frmBrowser
     End Sub
 
     Private Sub txtAddress_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAddress.KeyPress
-        If e.KeyChar = ChrW(13) Then NavToSite()
+        If e.KeyChar = ControlChars.Cr Then NavToSite()
     End Sub
     Private Sub txtAddress_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddress.TextChanged
         ' Any edit to the address disables Add until a new page finishes loading.

@@ -74,7 +74,7 @@ Public Class frmPassword
 
     Private Sub tboxPassword_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tboxPassword.KeyPress
         ' Enter in the box submits, the same as clicking Submit.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             btnSubmit_Click(sender, e)
         End If
     End Sub

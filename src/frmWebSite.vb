@@ -97,8 +97,8 @@ Public Class frmWebSite
             '  Update the renamed site in each Kid's list of blocked sites...
             For Each k In MyApp.Kids
                 ' The quotes around the name keep "Zoo" from matching inside "Zoo Kids".
-                If InStr(k.BlockedSites, Chr(34) & oldFname & Chr(34)) > 0 Then
-                    k.BlockedSites = Replace(k.BlockedSites, Chr(34) & oldFname & Chr(34), Chr(34) & testFname & Chr(34))
+                If InStr(k.BlockedSites, ControlChars.Quote & oldFname & ControlChars.Quote) > 0 Then
+                    k.BlockedSites = Replace(k.BlockedSites, ControlChars.Quote & oldFname & ControlChars.Quote, ControlChars.Quote & testFname & ControlChars.Quote)
                 End If
             Next k
 

@@ -17,18 +17,18 @@ Module modMediaFolders
         Dim root As String = ""
 
         Select Case SpecialFolder
-            Case 1 'Pictures
+            Case MusicType.Pictures
                 root = My.Computer.FileSystem.SpecialDirectories.MyPictures
                 ' The node key is the real folder path and the label is the display name.
                 ' RefreshFolders finds nodes by this key, and GetSelectedFolders maps the label
                 ' back to the path.
                 tv.Nodes.Add(root, "My Pictures")
                 st = "*.jpg"
-            Case 2 'Music
+            Case MusicType.Music
                 root = My.Computer.FileSystem.SpecialDirectories.MyMusic
                 tv.Nodes.Add(root, "My Music")
                 st = "*.mp3"
-            Case 3 'My Movies
+            Case MusicType.Videos
                 root = My.Computer.FileSystem.SpecialDirectories.MyDocuments
                 If Not System.IO.Directory.Exists(root & "\My Flash Videos") Then
                     ' Created up front so the folder always appears in the tree, even before any
@@ -184,13 +184,13 @@ Module modMediaFolders
         Dim nodeList As XmlNodeList = RootNode.SelectNodes("descendant::NODE[@checked=""True""]")
         Dim curnode As XmlNode
         Select Case SpecialFolder
-            Case 1 'Pictures
+            Case MusicType.Pictures
                 root = My.Computer.FileSystem.SpecialDirectories.MyPictures
                 actRoot = "My Pictures"
-            Case 2 'Music
+            Case MusicType.Music
                 root = My.Computer.FileSystem.SpecialDirectories.MyMusic
                 actRoot = "My Music"
-            Case 3 'My Movies
+            Case MusicType.Videos
                 root = My.Computer.FileSystem.SpecialDirectories.MyDocuments
                 actRoot = "My Documents"
         End Select
@@ -229,7 +229,7 @@ Module modMediaFolders
             Exit Function
         End If
         Select Case SpecialFolder
-            Case 1 'pictures
+            Case MusicType.Pictures
                 sr.WriteLine("<images>")
 
                 For cnt = 0 To s.Length - 1
@@ -242,7 +242,7 @@ Module modMediaFolders
                 Next
                 sr.WriteLine("</images>")
 
-            Case 2
+            Case MusicType.Music
                 sr.WriteLine("<songs>")
                 For cnt = 0 To s.Length - 1
                     sr.WriteLine(vbTab & "<songinfo>")
@@ -253,7 +253,7 @@ Module modMediaFolders
 
                 Next
                 sr.WriteLine("</songs>")
-            Case 3 'movies
+            Case MusicType.Videos
                 sr.WriteLine("<movies>")
                 For cnt = 0 To s.Length - 1
                     ' moviename is just the item's index in the list.
@@ -283,14 +283,14 @@ Module modMediaFolders
         sels = GetSelectedFolders(filename, SpecialFolder)
 
         Select Case SpecialFolder
-            Case 1
+            Case MusicType.Pictures
                 For cnt = 0 To sels.Count - 1
                     s = Directory.GetFiles(sels(cnt).ToString, "*.jpg")
                     If s.Length > 0 Then
                         allFileNames = AddArrays(allFileNames, s)
                     End If
                 Next
-            Case 2
+            Case MusicType.Music
                 For cnt = 0 To sels.Count - 1
                     s = Directory.GetFiles(sels(cnt).ToString, "*.mp3")
                     If s.Length > 0 Then
@@ -298,7 +298,7 @@ Module modMediaFolders
                     End If
                 Next
 
-            Case 3
+            Case MusicType.Videos
                 For cnt = 0 To sels.Count - 1
                     s = Directory.GetFiles(sels(cnt).ToString, "*.flv")
                     If s.Length > 0 Then
@@ -440,13 +440,13 @@ err_end:
         Dim xDoc As New XmlDocument
         xDoc.XmlResolver = Nothing
         Select Case MediaType
-            Case 1 'photos
+            Case MusicType.Pictures
                 filename = filename & "Photos.xml"
                 xmlNodeName = "img"
-            Case 2
+            Case MusicType.Music
                 filename = filename & "Music.xml"
                 xmlNodeName = "songinfo"
-            Case 3
+            Case MusicType.Videos
                 filename = filename & "Videos.xml"
                 xmlNodeName = "movie"
         End Select

@@ -68,8 +68,8 @@ Module modWindowFunctions
         ' Lets pending messages run before the z-order is walked.
         System.Windows.Forms.Application.DoEvents()
 
-        ' GetWindow 0 is the first window in z-order and 2 is the next one, so this walks every
-        ' sibling of the start form.
+        ' GetWindow 0 is the first window in z-order and GW_HWNDNEXT the next one, so this walks
+        ' every sibling of the start form.
         hWndCurr = GetWindow(hWndStart, 0)
 
         While hWndCurr <> System.IntPtr.Zero
@@ -88,7 +88,7 @@ Module modWindowFunctions
                 End If
             End If
 
-            hWndCurr = GetWindow(hWndCurr, 2)
+            hWndCurr = GetWindow(hWndCurr, GW_HWNDNEXT)
         End While
 
         openWindowsCount(openIndex) = i
@@ -113,7 +113,7 @@ Module modWindowFunctions
             If ch <> frmGlobalWelcome.Handle.ToInt32 Then
                 Call ShowWindow(ch, 5)
             End If
-            ch = GetWindow(ch, 2)
+            ch = GetWindow(ch, GW_HWNDNEXT)
         End While
 
         ShowStartButton(True)
@@ -124,7 +124,7 @@ Module modWindowFunctions
     Function IsTaskWindow(ByRef hwCurr As IntPtr) As Boolean
         IsTask = &H10000000 Or &H800000
         ' Both bits must be set: the window is visible (&H10000000) and has a border (&H800000).
-        IsTaskWindow = (GetWindowLong(hwCurr, -16) And IsTask) = IsTask
+        IsTaskWindow = (GetWindowLong(hwCurr, GWL_STYLE) And IsTask) = IsTask
     End Function
 
     Public Sub ShowStartButton(ByRef show As Boolean)
@@ -156,7 +156,7 @@ Module modWindowFunctions
                     If MyApp.LogEvents Then My.Application.Log.WriteEntry("Hide Start Button")
 
                     Call ShowWindow(hStartButton, 0)
-                    SetWindowPos(hStartButton, 1, -500, -500, 0, 0, 154)
+                    SetWindowPos(hStartButton, HWND_BOTTOM, -500, -500, 0, 0, 154)
                 End If
         End Select
     End Sub
@@ -395,7 +395,7 @@ Module modWindowFunctions
             If ch <> frmGlobalWelcome.Handle And ch <> frmGlobalBackyard.Handle And ch <> frmGlobalSettings.Handle Then
                 If IsTaskWindow(ch) = True Then
                     If IsIconic(ch) Then
-                        ShowWindow(ch, 9)
+                        ShowWindow(ch, SW_RESTORE)
                         If Not PreventFutureMin Then Exit Sub
                         RemoveMinimize(ch)
                         Exit While
@@ -403,7 +403,7 @@ Module modWindowFunctions
                 End If
             End If
 
-            ch = GetWindow(ch, 2)  ' get next window
+            ch = GetWindow(ch, GW_HWNDNEXT)
         End While
     End Sub
 
