@@ -35,10 +35,10 @@ Public Class TrapPasteTextBox
             If UBound(aSN) = 4 Then        'Basic error checking in case of bad string
                 ' Sibling boxes must be named tboxSN2 to tboxSN5 on the same parent, or Item
                 ' returns Nothing.
-                Parent.Controls.Item("tboxSN2").Text = Trim(aSN(1).ToString)
-                Parent.Controls.Item("tboxSN3").Text = Trim(aSN(2).ToString)
-                Parent.Controls.Item("tboxSN4").Text = Trim(aSN(3).ToString)
-                Parent.Controls.Item("tboxSN5").Text = Trim(aSN(4).ToString)
+                Parent.Controls.Item("tboxSN2").Text = Trim(aSN(1))
+                Parent.Controls.Item("tboxSN3").Text = Trim(aSN(2))
+                Parent.Controls.Item("tboxSN4").Text = Trim(aSN(3))
+                Parent.Controls.Item("tboxSN5").Text = Trim(aSN(4))
             End If
         ElseIf strClipBoard.Length >= 25 Then       'No dashes, just 25 characters
             ' Characters past 25 are dropped.

@@ -410,12 +410,11 @@ Public Class frmBackyard
                 r.X = site.Rect.X - 20
                 r.Y = site.Rect.Y - 20
                 If r.Contains(e.X, e.Y) Then
-                    Dim Param As String = "" 'Assume p=false
-                    Dim tmpKid As cKids = MyApp.Kids(MyApp.CurrentKidIndex)
-                    Dim AllowP As Boolean = tmpKid.CanPrintWebPages
+                    Dim Param As String = ""
+                    Dim Kid As cKids = MyApp.Kids(MyApp.CurrentKidIndex)
                     ' "/P" is passed to the site launch only when the current kid may print web
                     ' pages.
-                    If AllowP Then Param = "/P" 'Set p=True
+                    If Kid.CanPrintWebPages Then Param = "/P"
                     picLaunching.Location = New Point(r.X - 10, r.Y - 10)
                     picLaunching.Visible = True
                     BackgroundWorker1.RunWorkerAsync()

@@ -125,7 +125,7 @@ Public Class frmBrowser
         If txtAddress.Text.Length > 0 And WebBrowser1.ReadyState = WebBrowserReadyState.Complete Then
             If Not WebBrowser1.Url.ToString = curURL Then
                 ProgressBar1.Visible = False
-                tboxSiteName.Text = WebBrowser1.DocumentTitle.ToString
+                tboxSiteName.Text = WebBrowser1.DocumentTitle
                 curURL = WebBrowser1.Url.ToString
                 grpTitle.Enabled = True
                 grpOptions.Enabled = True
@@ -310,10 +310,7 @@ Public Class frmBrowser
         Dim format As ImageFormat
         Dim g As Graphics = Graphics.FromImage(favbmp)
         Dim sLowerFile As String
-        Dim PaintI As PaintEventArgs
-        Dim RegionToDraw As Rectangle = New Rectangle(Point.Empty, favbmp.Size)
 
-        PaintI = New PaintEventArgs(g, RegionToDraw)
         sLowerFile = sFile.ToLower()
         If sLowerFile.EndsWith(".emf") Then
             format = ImageFormat.Emf
@@ -338,7 +335,6 @@ Public Class frmBrowser
         'dispose of objects
         g.Dispose()
         favbmp.Dispose()
-        PaintI.Dispose()
     End Sub
 
     Private Sub AdjustLeft(ByVal p As Point)

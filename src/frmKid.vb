@@ -431,7 +431,6 @@ Public Class frmKid
                 If Len(Result) > 0 Then Result &= ", "
                 Result &= """" & item.Text & """"
             End If
-            item = Nothing
         Next
 
         Return Result
@@ -448,7 +447,6 @@ Public Class frmKid
                 If Len(Result) > 0 Then Result &= ", "
                 Result &= """" & item.Text & """"
             End If
-            item = Nothing
         Next
 
         Return Result

@@ -272,7 +272,7 @@ Partial Public Class frmSettings 'ControlPanel
             ' A zero result means no icon was chosen, and nothing changes.
             Filepath = Strings.Left(Filepath, InStr(1, Filepath, vbNullChar) - 1)
 
-            ChangeShortcutIcon(Path.GetFileName(CurGame.FilePath), Path.GetFullPath(CurGame.FilePath), Path.GetFileName(CurGame.StartMenuShortcut), MyApp.AppDirectory & "\AppsAllowed\", Filepath, CInt(nIconIndex))
+            ChangeShortcutIcon(Path.GetFileName(CurGame.FilePath), Path.GetFullPath(CurGame.FilePath), Path.GetFileName(CurGame.StartMenuShortcut), MyApp.AppDirectory & "\AppsAllowed\", Filepath, nIconIndex)
 
             btnChangeIcon.Enabled = False
 
@@ -383,10 +383,9 @@ Partial Public Class frmSettings 'ControlPanel
 
 
         Dim CurKid As cKids = MyApp.Kids.Item(ItemIndex + 1)
-        Dim Temp As String = CurKid.FName & " " & CurKid.LName
 
 
-        If MsgBox("Are you sure you want to delete " & (Temp.Trim.ToUpper) & "?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Remove Kid") = MsgBoxResult.No Then
+        If MsgBox("Are you sure you want to delete " & (CurKid.FName & " " & CurKid.LName).Trim.ToUpper & "?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Remove Kid") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -478,8 +477,7 @@ Partial Public Class frmSettings 'ControlPanel
 
             If EnabledMedia.Length > 0 Then
                 EnabledMedia = "Jellybean PC could not locate the following media:" & ControlChars.NewLine & ControlChars.NewLine & EnabledMedia & ControlChars.NewLine & "As a result, the associated feature(s) will not be available." & ControlChars.NewLine & "Do you wish to adjust your mutlimedia settings before continuing?"
-                Dim Response As MsgBoxResult = MsgBox(EnabledMedia, MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Multimedia Features")
-                If Response = MsgBoxResult.Yes Then
+                If MsgBox(EnabledMedia, MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Multimedia Features") = MsgBoxResult.Yes Then
                     GoHourGlass(False)
                     TabControl.SelectTab(GoToPageIfUserWants)
                     Exit Sub
@@ -634,7 +632,6 @@ Partial Public Class frmSettings 'ControlPanel
         Dim di As New IO.DirectoryInfo(MyApp.AppDirectory & "\AppsAllowed")
         Dim aryFi As IO.FileInfo()
         Dim OneGame As cGames
-        Dim i As Integer 'This variable is the Key value for the pair (Caption, icon) AND Value of the pair (index, location in collection that holds the shortcut filepath).
 
 
         LargeImageListApps.Images.Clear()
@@ -648,17 +645,14 @@ Partial Public Class frmSettings 'ControlPanel
             Directory.CreateDirectory(MyApp.AppDirectory & "\AppsAllowed")
         End If
 
-        i = 0 'This is the index value.
-
         aryFi = di.GetFiles("*.lnk")
 
         'Pull out all of the LNK files, and create a Game object to store the data in.
         For Each fi As IO.FileInfo In aryFi
 
             'This is the value (or, "item") in the pair.
-            OneGame = Nothing
-            ' Shortcuts that yield no data are skipped and do not advance i, so rows and
-            ' collection positions stay in step.
+            ' Shortcuts that yield no data are skipped, so rows and collection positions stay in
+            ' step.
             OneGame = ExtractInfoFromAppShortcut(fi, CreatePNG)
 
             If Not OneGame Is Nothing Then
@@ -677,7 +671,6 @@ Partial Public Class frmSettings 'ControlPanel
 
                 '(text, imagekey): a title with no image in the list shows none
                 ListViewApps.Items.Add(OneGame.Title, OneGame.Title)
-                i += 1  'Increment key value by one...
             End If
         Next
 
@@ -711,7 +704,6 @@ Partial Public Class frmSettings 'ControlPanel
 
         For Each fi As IO.FileInfo In aryFi
 
-            OneSite = Nothing
             OneSite = ExtractInfoFromSiteShortcut(fi, ".PB_URL", CreatePNGs)
 
             If Not OneSite Is Nothing Then

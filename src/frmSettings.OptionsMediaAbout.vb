@@ -151,10 +151,7 @@ Partial Public Class frmSettings
 
 
     Private Sub btnPhotoEnableAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPhotoEnableAll.Click
-        Dim confirm As MsgBoxResult
-        confirm = MsgBox("Are you sure you want to select all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action")
-
-        If confirm = MsgBoxResult.Ok Then
+        If MsgBox("Are you sure you want to select all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action") = MsgBoxResult.Ok Then
             ' IgnoreNodeCheck stays True only while the bulk tick loop runs, then goes back to
             ' False.
             Me.IgnoreNodeCheck = True
@@ -166,10 +163,7 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub btnPhotosDisableAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPhotosDisableAll.Click
-        Dim confirm As MsgBoxResult
-        confirm = MsgBox("Are you sure you want to unselect all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action")
-
-        If confirm = MsgBoxResult.Ok Then
+        If MsgBox("Are you sure you want to unselect all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action") = MsgBoxResult.Ok Then
             Me.IgnoreNodeCheck = True
             For Each node As TreeNode In treePhotoFolders.Nodes
                 TickNodes(False, node)
@@ -187,10 +181,7 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub btnMusicEnableAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMusicEnableAll.Click
-        Dim confirm As MsgBoxResult
-        confirm = MsgBox("Are you sure you want to select all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action")
-
-        If confirm = MsgBoxResult.Ok Then
+        If MsgBox("Are you sure you want to select all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action") = MsgBoxResult.Ok Then
             Me.IgnoreNodeCheck = True
             For Each node As TreeNode In treeMusicFolders.Nodes
                 TickNodes(True, node)
@@ -200,10 +191,7 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub btnMusicDisableAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMusicDisableAll.Click
-        Dim confirm As MsgBoxResult
-        confirm = MsgBox("Are you sure you want to unselect all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action")
-
-        If confirm = MsgBoxResult.Ok Then
+        If MsgBox("Are you sure you want to unselect all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action") = MsgBoxResult.Ok Then
             Me.IgnoreNodeCheck = True
             For Each node As TreeNode In treeMusicFolders.Nodes
                 TickNodes(False, node)
@@ -219,10 +207,7 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub btnVideoEnableAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVideoEnableAll.Click
-        Dim confirm As MsgBoxResult
-        confirm = MsgBox("Are you sure you want to select all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action")
-
-        If confirm = MsgBoxResult.Ok Then
+        If MsgBox("Are you sure you want to select all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action") = MsgBoxResult.Ok Then
             Me.IgnoreNodeCheck = True
             For Each node As TreeNode In treeVideoFolders.Nodes
                 TickNodes(True, node)
@@ -232,10 +217,7 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub btnVideoDisableAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVideoDisableAll.Click
-        Dim confirm As MsgBoxResult
-        confirm = MsgBox("Are you sure you want to unselect all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action")
-
-        If confirm = MsgBoxResult.Ok Then
+        If MsgBox("Are you sure you want to unselect all folders?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Confirm Action") = MsgBoxResult.Ok Then
             Me.IgnoreNodeCheck = True
             For Each node As TreeNode In treeVideoFolders.Nodes
                 TickNodes(False, node)
@@ -450,7 +432,7 @@ NotFound:
             'return HTML
             Return strHTML
         Catch ex As Exception
-            Return "Error: " & ex.Message.ToString
+            Return "Error: " & ex.Message
         End Try
     End Function
 
@@ -598,11 +580,8 @@ NotFound:
         ' Click fires after the tick has toggled, so True means the user has just ticked it.
         ' Unticking needs no confirmation.
         If chkTouchScreen.Checked = True Then
-            Dim confirm As MsgBoxResult
-            confirm = MsgBox("This option will hide the mouse cursor in the Backyard.  Only choose this feature if you have a touch screen monitor." & vbNewLine & vbNewLine & _
-                    "Do you have a touch screen monitor?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Do You Have a Touch Screen Monitor?")
-
-            If confirm = MsgBoxResult.Yes Then
+            If MsgBox("This option will hide the mouse cursor in the Backyard.  Only choose this feature if you have a touch screen monitor." & vbNewLine & vbNewLine & _
+                    "Do you have a touch screen monitor?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Do You Have a Touch Screen Monitor?") = MsgBoxResult.Yes Then
                 chkTouchScreen.Checked = True
             Else
                 chkTouchScreen.Checked = False
@@ -637,7 +616,7 @@ NotFound:
                     End Try
 
                 Else
-                    MsgBox("You have the latest version of Fernbrook PC (Version " & Application.ProductVersion.ToString & ").", MsgBoxStyle.Information, "No Updates Available")
+                    MsgBox("You have the latest version of Fernbrook PC (Version " & Application.ProductVersion & ").", MsgBoxStyle.Information, "No Updates Available")
                 End If
 
             Catch ex As Exception

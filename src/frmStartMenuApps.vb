@@ -129,7 +129,6 @@ Public Class frmStartMenuApps
 			End If
 
 			If LCase(Strings.Right(strTarget, 3)) = "exe" AndAlso InStr(LCase(fiFile.Name), "uninstall") = 0 Then
-				m_mpShortcutHelper = New cGames
 				m_mpShortcutHelper = ExtractInfoFromAppShortcut(fiFile, False)
 				If Not IsNothing(m_mpShortcutHelper.Image) Then
 					Try

@@ -274,7 +274,7 @@ Module modMediaFolders
     Public Function GetAllFileNames(ByVal filename As String, ByVal SpecialFolder As Integer) As String()
         Dim s() As String
         Dim allFileNames() As String
-        Dim sels As New ArrayList
+        Dim sels As ArrayList
         Dim cnt As Integer = 0
 
         ' The one-element array holding Nothing stands for "empty" until AddArrays replaces it

@@ -33,7 +33,6 @@ Module modWindowFunctions
         Dim WndText As String = ""
         Dim i As Short
         Dim hWndStart As IntPtr
-        Dim hwander As IntPtr
 
         ShowTaskbar(Not Hide)
         ShowStartButton(Not Hide)
@@ -54,8 +53,7 @@ Module modWindowFunctions
             openIndex = 1
             showIndex = 0
             If MyApp.LogEvents Then My.Application.Log.WriteEntry("Hide Windows")
-            hwander = frmGlobalWelcome.Handle
-            hWndStart = hwander.ToInt32
+            hWndStart = frmGlobalWelcome.Handle
         Else
             openIndex = 0
             showIndex = 1
