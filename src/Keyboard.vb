@@ -56,11 +56,11 @@ Module Keyboard
     Private Const WH_KEYBOARD_LL As Integer = 13
     Public KeyboardHandle As Integer
     ''' <summary>
-    ''' Set only by the Ctrl+Alt+P branch of IsHooked and never cleared in this module.
+    ''' Set only by the Ctrl+Alt+P branch of IsBlockedKey and never cleared in this module.
     ''' </summary>
     Public CtrlAltPDetected As Boolean
 
-    Private Sub HookedState(ByVal Text As String)
+    Private Sub LogBlockedKey(ByVal Text As String)
         If MyApp.LogEvents Then
             My.Application.Log.WriteEntry(Text)
         End If
@@ -91,65 +91,65 @@ Module Keyboard
     ''' Returns True for keys to swallow. There is no LLKHF_UP test, so both the key-down and the
     ''' key-up event of a blocked key are swallowed.
     ''' </summary>
-    Public Function IsHooked(ByRef Hookstruct As KBDLLHOOKSTRUCT) As Boolean
+    Public Function IsBlockedKey(ByRef Hookstruct As KBDLLHOOKSTRUCT) As Boolean
         ' The &H8000 bit of GetAsyncKeyState is set while the key is physically down when the call
         ' runs, not when the event was queued.
         If Hookstruct.vkCode = VK_ESCAPE And (GetAsyncKeyState(VK_CONTROL) And &H8000) <> 0 Then
-            hookedState("Ctrl + Esc blocked")
+            LogBlockedKey("Ctrl + Esc blocked")
             Return True
         End If
         ' Alt is taken from the event's own flags rather than polled, so it reflects the state at
         ' the moment this key event was generated.
         If Hookstruct.vkCode = VK_TAB And (Hookstruct.flags And LLKHF_ALTDOWN) <> 0 Then
-            hookedState("Alt + Tab blockd")
+            LogBlockedKey("Alt + Tab blockd")
             Return True
         End If
         If Hookstruct.vkCode = VK_F4 And (Hookstruct.flags And LLKHF_ALTDOWN) <> 0 Then
-            hookedState("Alt + F4 blockd")
+            LogBlockedKey("Alt + F4 blockd")
             Return True
         End If
 
         If Hookstruct.vkCode = VK_ESCAPE And (Hookstruct.flags And LLKHF_ALTDOWN) <> 0 Then
-            hookedState("Alt + Escape blocked")
+            LogBlockedKey("Alt + Escape blocked")
             Return True
         End If
         'disable the windows keys
         If Hookstruct.vkCode = VK_LWIN Or Hookstruct.vkCode = VK_RWIN Then
-            hookedState("WINDOWS KEY blocked")
+            LogBlockedKey("WINDOWS KEY blocked")
             Return True
         End If
         Select Case Hookstruct.vkCode
             Case VK_LAUNCH_MAIL
-                hookedState("MultiMedia LAUNCH MAIL KEY blocked")
+                LogBlockedKey("MultiMedia LAUNCH MAIL KEY blocked")
                 Return True
             Case VK_LAUNCH_MEDIA_SELECT
-                hookedState("MultiMedia LAUNCH MEDIA SELECT KEY blocked")
+                LogBlockedKey("MultiMedia LAUNCH MEDIA SELECT KEY blocked")
                 Return True
             Case VK_LAUNCH_APP1
-                hookedState("MultiMedia LAUNCH APP1 KEY blocked")
+                LogBlockedKey("MultiMedia LAUNCH APP1 KEY blocked")
                 Return True
             Case VK_LAUNCH_APP2
-                hookedState("MultiMedia LAUNCH APP2 KEY blocked")
+                LogBlockedKey("MultiMedia LAUNCH APP2 KEY blocked")
                 Return True
             Case VK_SLEEP
-                hookedState("MultiMedia SLEEP KEY blocked")
+                LogBlockedKey("MultiMedia SLEEP KEY blocked")
                 Return True
             Case VK_FIND
-                hookedState("MultiMedia FIND KEY blocked")
+                LogBlockedKey("MultiMedia FIND KEY blocked")
                 Return True
             Case VK_APPS
-                hookedState("Applications KEY (Natural keyboard) blocked")
+                LogBlockedKey("Applications KEY (Natural keyboard) blocked")
                 Return True
             Case VK_BROWSER_HOME
-                hookedState("MultiMedia BROSWER HOME KEY blocked")
+                LogBlockedKey("MultiMedia BROSWER HOME KEY blocked")
                 Return True
             Case VK_BROWSER_SEARCH
-                hookedState("MultiMedia BROSWER SEARCH KEY blocked")
+                LogBlockedKey("MultiMedia BROSWER SEARCH KEY blocked")
                 Return True
         End Select
         ' This combination is swallowed like the others but also recorded in CtrlAltPDetected.
         If Hookstruct.vkCode = VK_P And GetAsyncKeyState(VK_CONTROL) <> 0 And GetAsyncKeyState(VK_MENU) <> 0 Then
-            hookedState("*************************  Ctrl + Alt + P  Trapped **************")
+            LogBlockedKey("*************************  Ctrl + Alt + P  Trapped **************")
             If (GetAsyncKeyState(VK_CONTROL) And &H8000) <> 0 Then
                 CtrlAltPDetected = True
             End If
@@ -161,7 +161,7 @@ Module Keyboard
         ' Negative codes must go straight on to CallNextHookEx; only HC_ACTION events may be
         ' inspected or blocked.
         If Code = HC_ACTION Then
-            If IsHooked(lParam) Then
+            If IsBlockedKey(lParam) Then
                 ' A non-zero return keeps the key from reaching later hooks and the target window.
                 Return 1
             End If

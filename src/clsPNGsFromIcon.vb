@@ -75,41 +75,41 @@ Public NotInheritable Class clsPNGsFromIcon
     Private Function GetBestImageFromIcon(IconfileWithPath As String, IconIndex As Integer, DesiredSize As Integer, Optional GetBest As Boolean = False) As Image
         Dim bestIndex As Integer
         Dim best As IconImage
-        Dim multiIcon1 As MultiIcon
+        Dim multiIcon As MultiIcon
         Dim index As Integer = 0
-        Dim version As String = ""
+        Dim sizeKey As String = ""
 
-        multiIcon1 = New MultiIcon()
-        multiIcon1.Load(IconfileWithPath)
-        Dim iconImage1 As IconImage
+        multiIcon = New MultiIcon()
+        multiIcon.Load(IconfileWithPath)
+        Dim iconImage As IconImage
         ' Keys are the three-digit width plus the bit depth, e.g. a 48-pixel 32-bit image gives
         ' "04832", so sorting groups images by width.
-        Dim versionList As SortedList = New SortedList()
-        For Each iconImage1 In multiIcon1(IconIndex)
-            version = Format(iconImage1.Size.Width, "000") & GetFriendlyBitDepth(iconImage1.PixelFormat)
+        Dim sizeList As SortedList = New SortedList()
+        For Each iconImage In multiIcon(IconIndex)
+            sizeKey = Format(iconImage.Size.Width, "000") & GetFriendlyBitDepth(iconImage.PixelFormat)
             ' Add throws if two images share a width and depth; the caller's Catch handles that.
-            versionList.Add(version, index)
+            sizeList.Add(sizeKey, index)
             index += 1
-        Next iconImage1
+        Next iconImage
         bestIndex = -1
         If GetBest Then
-            bestIndex = versionList.GetByIndex(versionList.Count - 1)
+            bestIndex = sizeList.GetByIndex(sizeList.Count - 1)
         Else
             Dim sDesiredSize As String = Format(DesiredSize, "000")
             ' Searching backwards picks the highest-sorting key for the wanted width.
-            For index = versionList.Count - 1 To 0 Step -1
-                If Left(versionList.GetKey(index), 3) = sDesiredSize Then
-                    bestIndex = versionList.GetByIndex(index)
+            For index = sizeList.Count - 1 To 0 Step -1
+                If Left(sizeList.GetKey(index), 3) = sDesiredSize Then
+                    bestIndex = sizeList.GetByIndex(index)
                     Exit For
                 End If
             Next
             If bestIndex = -1 Then
                 ' With no image of the wanted width, the last-sorting image is used. An icon with
                 ' no images makes GetByIndex(-1) throw.
-                bestIndex = versionList.GetByIndex(versionList.Count - 1)
+                bestIndex = sizeList.GetByIndex(sizeList.Count - 1)
             End If
         End If
-        best = multiIcon1(IconIndex).Item(bestIndex)
+        best = multiIcon(IconIndex).Item(bestIndex)
         ' The bitmap keeps its own size, so a fallback image may not match the size in the file
         ' name.
         Return best.Icon.ToBitmap

@@ -854,7 +854,7 @@ Errs:
         System.Diagnostics.Process.Start(BuyLink)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         PrintDocument1.Print()
     End Sub
 

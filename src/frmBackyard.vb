@@ -335,16 +335,16 @@ Public Class frmBackyard
             ' Errors are ignored here; for example, WaitForInputIdle throws for a process with no
             ' message loop or one that has exited.
             On Error Resume Next
-            Dim tmpWindowHandle As IntPtr = IntPtr.Zero
+            Dim GameWindow As IntPtr = IntPtr.Zero
             MyApp.RunningGame.WaitForInputIdle() 'For some reason not working with TS.
-            tmpWindowHandle = MyApp.RunningGame.MainWindowHandle
-            If IsIconic(tmpWindowHandle) Then
+            GameWindow = MyApp.RunningGame.MainWindowHandle
+            If IsIconic(GameWindow) Then
                 'restore a mimimized window
-                ShowWindow(tmpWindowHandle, SW_RESTORE)
-                RemoveMinimize(tmpWindowHandle)
+                ShowWindow(GameWindow, SW_RESTORE)
+                RemoveMinimize(GameWindow)
                 On Error GoTo 0
                 Exit Sub
-            ElseIf (tmpWindowHandle = IntPtr.Zero And Not My.Application.CommandLineArgs.Contains("-s")) Then
+            ElseIf (GameWindow = IntPtr.Zero And Not My.Application.CommandLineArgs.Contains("-s")) Then
                 RestoreMinWindowWithTopZOrder(True)
             End If
         End If

@@ -530,7 +530,7 @@ Public Class frmKid
         SetBtnStatus()
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         radioFromFile.Checked = False
         radioResources.Checked = True
         If ListBox1.SelectedIndex = 0 Then

@@ -4,8 +4,8 @@ Public Class frmPassword
 
 #Region " Method to Paint Background"
     Public Shared Function DropShadowSupported() As Boolean
-        Dim g_os As OperatingSystem = Environment.OSVersion
-        Return (g_os.Platform = PlatformID.Win32NT) And (g_os.Version.CompareTo(New Version(5, 1, 0, 0)) >= 0)
+        Dim os As OperatingSystem = Environment.OSVersion
+        Return (os.Platform = PlatformID.Win32NT) And (os.Version.CompareTo(New Version(5, 1, 0, 0)) >= 0)
     End Function
 
     Private Const CS_DROPSHADOW As Integer = 131072

@@ -5,7 +5,7 @@ Partial Public Class frmSettings 'ControlPanel
 
 #Region "Load"
 
-    Private Sub frmControlPanel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The font bytes are pinned so their address stays fixed while the font collection and GDI
         ' read from it. AddFontMemResourceEx also registers the font with GDI.
@@ -29,7 +29,7 @@ Partial Public Class frmSettings 'ControlPanel
 
     End Sub
 
-    Private Sub frmControlPanel_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmSettings_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Closing this window exits the application through ExitAppFromSettings.
         ExitAppFromSettings()
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class frmSettings 'ControlPanel
         MyApp.ShowingDialog = False
     End Sub
 
-    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseApps.Click
+    Private Sub btnBrowseApps_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseApps.Click
 
         Try
             With OpenFileDialog1
@@ -235,7 +235,7 @@ Partial Public Class frmSettings 'ControlPanel
         MyApp.ShowingDialog = False
     End Sub
 
-    Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeIcon.Click
+    Private Sub btnChangeIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeIcon.Click
         Dim ItemIndex As Integer
         Dim Filepath As String
         Dim nIconIndex As Int32
@@ -305,7 +305,7 @@ Partial Public Class frmSettings 'ControlPanel
 
     End Sub
 
-    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveApp.Click
+    Private Sub btnRemoveApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveApp.Click
 
         Dim ItemIndex As Integer
 
@@ -587,9 +587,9 @@ Partial Public Class frmSettings 'ControlPanel
             NewTitle = OldTitle
         Else
 
-            Dim AppDirectory As String = MyApp.AppDirectory & "\AppsAllowed"
-            Dim OldFilePath As String = AppDirectory & "\" & OldTitle & ".lnk"
-            Dim NewFilePath As String = AppDirectory & "\" & NewTitle & ".lnk"
+            Dim AppsAllowed As String = MyApp.AppDirectory & "\AppsAllowed"
+            Dim OldFilePath As String = AppsAllowed & "\" & OldTitle & ".lnk"
+            Dim NewFilePath As String = AppsAllowed & "\" & NewTitle & ".lnk"
 
             ' A new name that is already taken gets "(copy)" appended until it is free, e.g.
             ' "Paint" becomes "Paint(copy)", then "Paint(copy)(copy)". The title follows, so the
@@ -738,7 +738,7 @@ Partial Public Class frmSettings 'ControlPanel
 #Region "OptionControls"
 
     'Called when the user selects an app in the app list
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewApps.SelectedIndexChanged
+    Private Sub ListViewApps_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListViewApps.SelectedIndexChanged
 
         btnRemoveApp.Enabled = True
         btnChangeIcon.Enabled = True
@@ -751,7 +751,7 @@ Partial Public Class frmSettings 'ControlPanel
         btnSiteOptions.Enabled = True
     End Sub
 
-    Private Sub LViewKids_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewKids.SelectedIndexChanged
+    Private Sub ListViewKids_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewKids.SelectedIndexChanged
         ' Remove and Edit are enabled only while a kid row is focused.
         If ListViewKids.FocusedItem Is Nothing Then
             btnRemoveKid.Enabled = False

@@ -521,23 +521,23 @@ NotFound:
         If amount = 0 Then Exit Sub
 
         ' Estimated seconds remaining
-        Dim elapsedSeconds As Integer = CInt((Date.Now - DownloadStartTime).TotalSeconds / ProgressBarFlvDownload.Value * (ProgressBarFlvDownload.Maximum - ProgressBarFlvDownload.Value))
+        Dim secondsRemaining As Integer = CInt((Date.Now - DownloadStartTime).TotalSeconds / ProgressBarFlvDownload.Value * (ProgressBarFlvDownload.Maximum - ProgressBarFlvDownload.Value))
 
         ' Time span and text
-        Dim timeRemainingSpanRemaining As TimeSpan = New TimeSpan(0, 0, elapsedSeconds)
+        Dim timeRemainingSpan As TimeSpan = New TimeSpan(0, 0, secondsRemaining)
 
         ' Parts that are zero are left out. For example, 3725 s reads "1 hr 2 min 5 sec", and 0 s
         ' reads as an empty string. TimeSpan.Hours only runs 0 to 23, so whole days are not shown.
         Dim timeRemaining As String = ""
         ' Get a time remaining
-        If timeRemainingSpanRemaining.Hours > 0 Then
-            timeRemaining = timeRemainingSpanRemaining.Hours & " hr "
+        If timeRemainingSpan.Hours > 0 Then
+            timeRemaining = timeRemainingSpan.Hours & " hr "
         End If
-        If timeRemainingSpanRemaining.Minutes > 0 Then
-            timeRemaining &= timeRemainingSpanRemaining.Minutes & " min "
+        If timeRemainingSpan.Minutes > 0 Then
+            timeRemaining &= timeRemainingSpan.Minutes & " min "
         End If
-        If timeRemainingSpanRemaining.Seconds > 0 Then
-            timeRemaining &= timeRemainingSpanRemaining.Seconds & " sec"
+        If timeRemainingSpan.Seconds > 0 Then
+            timeRemaining &= timeRemainingSpan.Seconds & " sec"
         End If
 
         'Show file downloading information

@@ -40,7 +40,7 @@ Public Class frmSplash
         If System.IO.File.Exists(CustomerPicture) Then
             Dim pic As Bitmap = New Bitmap(My.Resources.PB_Logo)
             Dim CustPic As New Bitmap(CustomerPicture)
-            Dim CustomerArea As Integer = (pic.Width * pic.Height)
+            Dim LogoArea As Integer = (pic.Width * pic.Height)
             Dim CustPicArea As Integer = (CustPic.Width * CustPic.Height)
             Dim newH As Integer = 0
             Dim newW As Integer = 0
@@ -50,8 +50,8 @@ Public Class frmSplash
 
             'check to see if the custpic is bigger in area than our logo
             'scale it to X%
-            If CustPicArea > CustomerArea * 0.8 Then
-                percent = System.Math.Sqrt(CustomerArea / CustPicArea)
+            If CustPicArea > LogoArea * 0.8 Then
+                percent = System.Math.Sqrt(LogoArea / CustPicArea)
                 percent = percent * 0.8
                 newW = CustPic.Width * percent
                 newH = CustPic.Height * percent

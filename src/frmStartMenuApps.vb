@@ -28,7 +28,7 @@ Public Class frmStartMenuApps
 	Private Sub LoadApps()
 		Dim intImgIndex As Integer = 0
 		Dim iPercentToMove As Integer
-		Dim m_cGameHelper As cGames
+		Dim StartMenuApp As cGames
 		Dim mShFileInfo As New SHFILEINFO
 
 		ImageListSmall.Images.Clear()
@@ -41,11 +41,11 @@ Public Class frmStartMenuApps
 		mShFileInfo.szTypeName = New String(Chr(0), 80)
 		'  Get the image for each cGames object and add it to the images collection
 		If colStartMenuApps.Count > 0 Then iPercentToMove = CInt(20 / colStartMenuApps.Count)
-		For Each m_cGameHelper In colStartMenuApps
-			ImageListSmall.Images.Add(m_cGameHelper.Image)
+		For Each StartMenuApp In colStartMenuApps
+			ImageListSmall.Images.Add(StartMenuApp.Image)
 			' The image index is the position in ImageListSmall, which matches the add order even
 			' though the list view sorts its items.
-			ListView1.Items.Add(m_cGameHelper.Title, intImgIndex)
+			ListView1.Items.Add(StartMenuApp.Title, intImgIndex)
 			intImgIndex += 1
 			ProgressBar1.Value = Math.Min(ProgressBar1.Value + iPercentToMove, 100)
 			ProgressBar1.Update()
@@ -115,7 +115,7 @@ Public Class frmStartMenuApps
 		Dim oShell As New IWshShell_Class
 		Dim sShortcut As IWshShortcut_Class
 		Dim strTarget As String
-		Dim m_mpShortcutHelper As cGames
+		Dim StartMenuApp As cGames
 
 		arrFiles = objWork.GetFiles("*.lnk")
 
@@ -129,13 +129,13 @@ Public Class frmStartMenuApps
 			End If
 
 			If LCase(Strings.Right(strTarget, 3)) = "exe" AndAlso InStr(LCase(fiFile.Name), "uninstall") = 0 Then
-				m_mpShortcutHelper = ExtractInfoFromAppShortcut(fiFile, False)
-				If Not IsNothing(m_mpShortcutHelper.Image) Then
+				StartMenuApp = ExtractInfoFromAppShortcut(fiFile, False)
+				If Not IsNothing(StartMenuApp.Image) Then
 					Try
 						' The collection is keyed by title, so a second shortcut with the same
 						' title throws and is silently dropped; the first one found wins. This
 						' program's own shortcut is also left out.
-						If LCase(fiFile.Name) <> "peanut butter pc.lnk" And LCase(fiFile.Name) <> "selrivel.exe" Then colStartMenuApps.Add(m_mpShortcutHelper, m_mpShortcutHelper.Title)
+						If LCase(fiFile.Name) <> "peanut butter pc.lnk" And LCase(fiFile.Name) <> "selrivel.exe" Then colStartMenuApps.Add(StartMenuApp, StartMenuApp.Title)
 					Catch ex As Exception
 					End Try
 				End If
@@ -174,8 +174,8 @@ Public Class frmStartMenuApps
 		For Each item As ListViewItem In ListView1.CheckedItems
 			' This lookup relies on the list item text being exactly the title used as the
 			' collection key.
-			Dim m_mpShortcutHelper As cGames = CType(colStartMenuApps(item.Text), cGames)
-			Dim sSourcePath As String = m_mpShortcutHelper.StartMenuShortcut
+			Dim StartMenuApp As cGames = CType(colStartMenuApps(item.Text), cGames)
+			Dim sSourcePath As String = StartMenuApp.StartMenuShortcut
 			Dim sDestinationPath As String = sAppsAllowed & "\" & Path.GetFileName(sSourcePath)
 			' An existing file is never overwritten; File.Copy would throw on it.
 			If File.Exists(sDestinationPath) Then

@@ -32,8 +32,8 @@ Public Class frmWebSite
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim s() As String = {">", "<", "/", """", "\", "|", ":", "?", "*"}
 
-        Dim testFname As String
-        Dim oldFname As String
+        Dim NewTitle As String
+        Dim OldTitle As String
         Dim s1 As cWebsites
         Dim i As Integer
         Dim k As cKids
@@ -42,50 +42,49 @@ Public Class frmWebSite
 
         _Title = Trim(tboxSiteName.Text) ' need for unknown chars check
         s1 = CType(MyApp.MasterListofSites(_SiteIndex), cWebsites)
-        oldFname = s1.Title
-        testFname = tboxSiteName.Text
+        OldTitle = s1.Title
+        NewTitle = tboxSiteName.Text
         ' The title becomes a file name, so characters Windows forbids in file names are removed.
         For i = 0 To s.GetUpperBound(0)
-            testFname = Trim(testFname.Replace(s(i), ""))
+            NewTitle = Trim(NewTitle.Replace(s(i), ""))
         Next i
 
         ' When every character was stripped, the old name stands: no file or kid list is touched,
         ' and only the settings are written.
-        If testFname.Length = 0 Then ' just use the old name
-            testFname = oldFname
-            ini = New cIniFile(MyApp.AppDirectory & "\SitesAllowed\" & oldFname & ".PB_URL")
+        If NewTitle.Length = 0 Then ' just use the old name
+            NewTitle = OldTitle
+            ini = New cIniFile(MyApp.AppDirectory & "\SitesAllowed\" & OldTitle & ".PB_URL")
             ini.WriteBoolean("Settings", "BlockPopUps", chkBlockPopUps.Checked)
             ini.WriteBoolean("Settings", "MaintainDomain", chkBlockDomainChange.Checked)
         Else
-            ' Holds the SitesAllowed folder path for now.
-            newIconName = MyApp.AppDirectory & "\SitesAllowed"
-            oldIconName = newIconName & "\" & oldFname & ".PB_URL"
-            newFullFileName = newIconName & "\" & testFname & ".PB_URL"
+            Dim SitesAllowed As String = MyApp.AppDirectory & "\SitesAllowed"
+            oldFullFileName = SitesAllowed & "\" & OldTitle & ".PB_URL"
+            newFullFileName = SitesAllowed & "\" & NewTitle & ".PB_URL"
 
-            If testFname <> oldFname Then
+            If NewTitle <> OldTitle Then
                 ' A change of case alone finds the site's own file, which is no clash.
-                Do While File.Exists(newFullFileName) = True And UCase(newFullFileName) <> UCase(oldIconName)
+                Do While File.Exists(newFullFileName) = True And UCase(newFullFileName) <> UCase(oldFullFileName)
                     ' Drops the 7-character ".PB_URL" and appends "(copy)" until the name is free,
                     ' e.g. "Zoo.PB_URL" taken gives "Zoo(copy).PB_URL", then
                     ' "Zoo(copy)(copy).PB_URL".
                     newFullFileName = Strings.Left(newFullFileName, newFullFileName.Length - 7) & "(copy).PB_URL"
-                    testFname = testFname & "(copy)"
+                    NewTitle = NewTitle & "(copy)"
                 Loop
-                If File.Exists(oldIconName) Then
-                    File.Move(oldIconName, newFullFileName)
+                If File.Exists(oldFullFileName) Then
+                    File.Move(oldFullFileName, newFullFileName)
                 End If
             End If
             '  Move the Icon file if need be....
-            oldFullFileName = Strings.Left(oldIconName, oldIconName.Length - 7) & ".ico"
+            oldIconName = Strings.Left(oldFullFileName, oldFullFileName.Length - 7) & ".ico"
             newIconName = Strings.Left(newFullFileName, newFullFileName.Length - 7) & ".ico"
             ' The paths are equal, case aside, when only the title's case changed; File.Move fails
             ' if the target exists, so any icon already there is deleted first.
-            If UCase(oldFullFileName) <> UCase(newIconName) Then
-                If File.Exists(oldFullFileName) Then
+            If UCase(oldIconName) <> UCase(newIconName) Then
+                If File.Exists(oldIconName) Then
                     If File.Exists(newIconName) Then
                         File.Delete(newIconName)
                     End If
-                    File.Move(oldFullFileName, newIconName)
+                    File.Move(oldIconName, newIconName)
                 End If
             End If
 
@@ -97,8 +96,8 @@ Public Class frmWebSite
             '  Update the renamed site in each Kid's list of blocked sites...
             For Each k In MyApp.Kids
                 ' The quotes around the name keep "Zoo" from matching inside "Zoo Kids".
-                If InStr(k.BlockedSites, ControlChars.Quote & oldFname & ControlChars.Quote) > 0 Then
-                    k.BlockedSites = Replace(k.BlockedSites, ControlChars.Quote & oldFname & ControlChars.Quote, ControlChars.Quote & testFname & ControlChars.Quote)
+                If InStr(k.BlockedSites, ControlChars.Quote & OldTitle & ControlChars.Quote) > 0 Then
+                    k.BlockedSites = Replace(k.BlockedSites, ControlChars.Quote & OldTitle & ControlChars.Quote, ControlChars.Quote & NewTitle & ControlChars.Quote)
                 End If
             Next k
 
@@ -109,7 +108,7 @@ Public Class frmWebSite
         Me.Close()
     End Sub
 
-    Private Sub tboxFName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tboxSiteName.TextChanged
+    Private Sub tboxSiteName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tboxSiteName.TextChanged
         SetBtnStatus()
     End Sub
     Private Sub SetBtnStatus()

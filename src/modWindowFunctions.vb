@@ -165,7 +165,7 @@ Module modWindowFunctions
     Public Sub ShowTaskbar(ByRef show As Boolean)
         'Hide the Taskbar
         Dim tbar As RECT
-        Dim kids As RECT
+        Dim WorkArea As RECT
         Dim Taskbar As Integer
         Dim screen_width, screen_height As Integer 'The screen's size.
 
@@ -185,34 +185,34 @@ Module modWindowFunctions
             SetWindowPos(Taskbar, 0, 0, 0, 0, 0, &H40)
 
             ' The work area becomes the screen minus the taskbar's edge. Example: on a 1920x1080
-            ' screen with the taskbar at the bottom and tbar.top = 1040, kids is (0, 0, 1920,
+            ' screen with the taskbar at the bottom and tbar.top = 1040, WorkArea is (0, 0, 1920,
             ' 1040).
             GetWindowRect(Taskbar, tbar)
             If tbar.left = 0 And tbar.right = screen_width Then
-                kids.left = 0
-                kids.right = screen_width
+                WorkArea.left = 0
+                WorkArea.right = screen_width
                 If tbar.top = 0 Then
-                    kids.top = tbar.bottom
-                    kids.bottom = screen_height
+                    WorkArea.top = tbar.bottom
+                    WorkArea.bottom = screen_height
                 Else
-                    kids.top = 0
-                    kids.bottom = tbar.top
+                    WorkArea.top = 0
+                    WorkArea.bottom = tbar.top
                 End If
             Else
-                kids.top = 0
-                kids.bottom = screen_height
+                WorkArea.top = 0
+                WorkArea.bottom = screen_height
                 If tbar.left = 0 Then
-                    kids.left = tbar.right
-                    kids.right = screen_width
+                    WorkArea.left = tbar.right
+                    WorkArea.right = screen_width
                 Else
-                    kids.left = 0
-                    kids.right = tbar.left
+                    WorkArea.left = 0
+                    WorkArea.right = tbar.left
                 End If
             End If
 
             ' 47 sets the desktop work area, and 2 broadcasts the change so other windows
             ' re-layout.
-            SystemParametersInfo(47, 0, kids, 2)
+            SystemParametersInfo(47, 0, WorkArea, 2)
 
         Else
             If Not CBool(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSizeMove", 1)) Then
@@ -225,12 +225,12 @@ Module modWindowFunctions
             SetWindowPos(Taskbar, -2, 0, 0, 0, 0, &H91)
 
             ' While hidden, the work area covers the whole primary screen.
-            kids.top = 0
-            kids.left = 0
-            kids.bottom = screen_height
-            kids.right = screen_width
+            WorkArea.top = 0
+            WorkArea.left = 0
+            WorkArea.bottom = screen_height
+            WorkArea.right = screen_width
 
-            SystemParametersInfo(47, 0, kids, 2)
+            SystemParametersInfo(47, 0, WorkArea, 2)
         End If
 
     End Sub
