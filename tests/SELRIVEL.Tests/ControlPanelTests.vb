@@ -1,6 +1,6 @@
 Imports SELRIVEL
 
-''' <summary>Jobs 6 to 15: the parents' control panel.</summary>
+''' <summary>The parents' control panel.</summary>
 Public Class ControlPanelTests
     Public Sub New()
         FreshProgram()

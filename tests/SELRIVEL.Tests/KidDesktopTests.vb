@@ -1,6 +1,6 @@
 Imports SELRIVEL
 
-''' <summary>Jobs 16 to 20: the kids' side, entered as StartApp enters it.</summary>
+''' <summary>The kids' side, entered as StartApp enters it.</summary>
 Public Class KidDesktopTests
     Public Sub New()
         FreshProgram()

@@ -1,6 +1,6 @@
 Imports SELRIVEL
 
-''' <summary>The rules the jobs rest on: settings file, shortcuts, site options, media lists, kids' icons.</summary>
+''' <summary>The shared rules: settings file, shortcuts, site options, media lists, kids' icons.</summary>
 Public Class SharedCodeTests
     Public Sub New()
         FreshProgram()

@@ -1,7 +1,7 @@
 Imports SELRIVEL
 Imports SELRIVEL.My
 
-''' <summary>Jobs 1 to 5, and the licence stand-in answering the program's own web service client.</summary>
+''' <summary>The splash, the activation wizard, and the licence stand-in answering the program's own web service client.</summary>
 Public Class StartAndLicenceTests
     Private Shared Server As Net.HttpListener
 
