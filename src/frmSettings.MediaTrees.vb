@@ -4,7 +4,7 @@ Partial Class frmSettings
     Private Sub Videos_BackgroundWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Videos_BackgroundWorker.DoWork
         ' This runs on the worker thread and fills only the off-screen temporary tree.
         ' RunWorkerCompleted moves the nodes to the visible tree on the UI thread.
-        modMediaFolders.RefreshFolders(MyApp.AppDirectory & "\Interactive\VideoFolders.xml", 3, TempVideosTreeForThread)
+        modMediaFolders.RefreshFolders(MyApp.AppDirectory & "\Interactive\VideoFolders.xml", MusicType.Videos, TempVideosTreeForThread)
     End Sub
 
     Private Sub Photos_BackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Photos_BackgroundWorker.RunWorkerCompleted
