@@ -96,8 +96,8 @@ Public Class frmWebSite
             '  Update the renamed site in each Kid's list of blocked sites...
             For Each k In MyApp.Kids
                 ' The quotes around the name keep "Zoo" from matching inside "Zoo Kids".
-                If InStr(k.BlockedSites, ControlChars.Quote & OldTitle & ControlChars.Quote) > 0 Then
-                    k.BlockedSites = Replace(k.BlockedSites, ControlChars.Quote & OldTitle & ControlChars.Quote, ControlChars.Quote & NewTitle & ControlChars.Quote)
+                If InStr(k.BlockedSites, """" & OldTitle & """") > 0 Then
+                    k.BlockedSites = Replace(k.BlockedSites, """" & OldTitle & """", """" & NewTitle & """")
                 End If
             Next k
 
